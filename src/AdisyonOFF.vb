@@ -132,8 +132,8 @@ Public Class AdisyonOFF
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        ' Closes this form by disposing it.
-        Me.Dispose()
+        ' Closes this form.
+        Me.Close()
     End Sub
 
     Sub BUL(ByVal M_ID As Long)

@@ -292,8 +292,8 @@ Public Class AdisyonON
 
 #Region " BUTTON4 ÇIK "
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' Disposing the form closes the screen.
-        Me.Dispose()
+        ' Closing the form ends its dialog and returns to the menu.
+        Me.Close()
     End Sub
 #End Region
 

@@ -29,7 +29,7 @@ Public Class Adisyonlar
         Me.DG0.DataSource = DTD
     End Sub
     Private Sub Btn_Cikis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cikis.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub Btn_Sec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Sec.Click
         Dim bark As Long = 0
@@ -39,7 +39,7 @@ Public Class Adisyonlar
             Me.L1.Tag = NULD(DTD, bark, "a_id")
             Me.L2.Text = NULA(DTD, bark, "a_kisi_sayisi")
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub Btn_Ekle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Ekle.Click
         Me.Txt_FisNo.Text = ""

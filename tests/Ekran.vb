@@ -1,0 +1,154 @@
+' Test helpers: a work folder with its connect.ini, the PDA service stand-in on a free loopback port,
+' and a Windows Forms timer, started on the test's thread, that ticks inside the program's modal loops:
+' it answers message boxes and hands each form that opens to the step queued for it.
+Imports System.Reflection
+
+Public Module Ekran
+    Public ReadOnly Mesajlar As New List(Of String)
+    Private ReadOnly Adimlar As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private WithEvents Saat As Timer
+    Private Bekleyen As Form
+    Private BeklemeBasi As DateTime
+
+    Public Function MesajKutusu(ByVal f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm"
+    End Function
+
+    ' The next message box is answered with sonuc.
+    Public Sub Cevap(ByVal sonuc As DialogResult)
+        Adimlar.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))( _
+            AddressOf MesajKutusu, Sub(f) f.DialogResult = sonuc))
+    End Sub
+
+    ' The next form of type T that opens is handed to adim.
+    Public Sub Ekranda(Of T As Form)(ByVal adim As Action(Of T))
+        Adimlar.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))( _
+            Function(f) TypeOf f Is T, Sub(f) adim(DirectCast(f, T))))
+    End Sub
+
+    ' Raises a control's Click as a tap does (links and pictures have no PerformClick).
+    Public Sub Tikla(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    Public Sub Basla()
+        Mesajlar.Clear()
+        Adimlar.Clear()
+        If Saat Is Nothing Then
+            Saat = New Timer With {.Interval = 40}
+            Saat.Start()
+        End If
+    End Sub
+
+    Public ReadOnly Property Bitti As Boolean
+        Get
+            Return Adimlar.Count = 0
+        End Get
+    End Property
+
+    Private Sub Saat_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Saat.Tick
+        If Application.OpenForms.Count = 0 Then Return
+        Dim f As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+        If Not f.Visible OrElse Not f.Modal Then Return
+        If Adimlar.Count > 0 AndAlso Adimlar.Peek().Key(f) Then
+            Dim adim As Action(Of Form) = Adimlar.Dequeue().Value
+            If MesajKutusu(f) Then Mesajlar.Add(MesajMetni(f))
+            adim(f)
+        ElseIf MesajKutusu(f) Then
+            Mesajlar.Add(MesajMetni(f))
+            f.DialogResult = DialogResult.OK
+        ElseIf f IsNot Bekleyen Then
+            Bekleyen = f : BeklemeBasi = Now
+        ElseIf (Now - BeklemeBasi).TotalSeconds > 20 Then
+            ' A screen that no step was queued for: closed so that the run goes on and the test fails.
+            Mesajlar.Add("KAPATILDI: " & f.GetType().Name)
+            f.Close()
+        End If
+    End Sub
+
+    Public Function MesajMetni(ByVal f As Form) As String
+        Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+    End Function
+End Module
+
+' A work folder with connect.ini, and the PDA service stand-in on a free loopback port over its own database.
+Public Class Ortam
+    Implements IDisposable
+
+    Public ReadOnly Klasor As String
+    Public ReadOnly Takas As String
+    Public ReadOnly ServisDb As String
+    Public ReadOnly Url As String
+    Private ReadOnly Servis As Process
+
+    Public Sub New(Optional ByVal tur As String = "WEB", Optional ByVal servisli As Boolean = True)
+        Klasor = Path.Combine(Path.GetTempPath(), "tordevia-" & Guid.NewGuid().ToString("N"))
+        Takas = Path.Combine(Klasor, "takas") & "/"
+        Directory.CreateDirectory(Takas)
+        Directory.SetCurrentDirectory(Klasor)
+        ServisDb = Path.Combine(Klasor, "servis.db")
+        Dim dinle As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        dinle.Start()
+        Url = "http://127.0.0.1:" & CType(dinle.LocalEndpoint, Net.IPEndPoint).Port & "/Service.asmx"
+        dinle.Stop()
+        File.WriteAllLines("connect.ini", New String() {"6", "3", Takas, Url, tur, "PDA1", "tbl_001_", "tbl_001_01_", "1", "1", "resto.sdf"})
+        If servisli Then
+            Dim exe As String = Path.Combine(Path.GetDirectoryName(GetType(Ortam).Assembly.Location), "PdaService.exe")
+            Dim bilgi As New ProcessStartInfo("mono", """" & exe & """ """ & ServisDb & """ " & Url & " """ & Takas & """")
+            bilgi.UseShellExecute = False
+            bilgi.RedirectStandardOutput = True
+            Servis = Process.Start(bilgi)
+            Dim satir As String = Servis.StandardOutput.ReadLine()
+            If satir Is Nothing OrElse Not satir.StartsWith("ready") Then Throw New Exception("servis başlamadı: " & satir)
+        End If
+        Basla()
+    End Sub
+
+    ' The login screen, loaded as the program opens it: its Load reads connect.ini into the settings.
+    Public Function Giris() As Giris
+        Dim g As New Giris
+        g.Show()
+        Return g
+    End Function
+
+    ' Veri Aktarımları as a first run does it: create the local database, then synchronise it.
+    Public Sub VeriTabani(Optional ByVal senkron As Boolean = True)
+        Dim v As New sqldb
+        v.Show()
+        Cevap(DialogResult.Yes)
+        Tikla(v.LinkLabel1)
+        If senkron Then Tikla(v.LinkLabel3)
+        v.Dispose()
+    End Sub
+
+    ' The service database, read directly.
+    Public Function Sorgu(ByVal sql As String) As DataTable
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & ServisDb)
+            c.Open()
+            Dim dt As New DataTable
+            Using a As New Mono.Data.Sqlite.SqliteDataAdapter(sql, c)
+                a.Fill(dt)
+            End Using
+            Return dt
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            f.Dispose()
+        Next
+        If Servis IsNot Nothing AndAlso Not Servis.HasExited Then Servis.Kill() : Servis.WaitForExit()
+        Directory.SetCurrentDirectory(Path.GetTempPath())
+        Try
+            Directory.Delete(Klasor, True)
+        Catch ex As Exception
+        End Try
+    End Sub
+End Class
+
+Public Module Ornek
+    ' Users of the service stand-in's sample data: 101 may cancel items, 102 may not.
+    Public Const KULLANICI As String = "101"
+    Public Const KULLANICI_ID As Long = 1
+    Public Const IPTALSIZ As String = "102"
+End Module
