@@ -133,7 +133,7 @@ Public Class AdisyonOFF
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         ' Closes this form.
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Sub BUL(ByVal M_ID As Long)

@@ -15,7 +15,7 @@ Public Class Adisyonlar
         satirx = satirx & " tbl_user ON AdsMas.a_userid = tbl_user.a_id"
         satirx = satirx & " WHERE AdsMas.a_mid=" & Val(Me.Label1.Tag) & " AND AdsMas.a_durum=0"
         DTD = SQL_Tablo_TXT(satirx, "T")
-        Me.DG0.Controls.Clear() : Me.DG0.DataSource = DTD
+        Me.DG0.DataSource = DTD
     End Sub
     Private Sub Adisyonlar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim CTRL As New IZGARA
@@ -29,7 +29,7 @@ Public Class Adisyonlar
         Me.DG0.DataSource = DTD
     End Sub
     Private Sub Btn_Cikis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cikis.Click
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
     Private Sub Btn_Sec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Sec.Click
         Dim bark As Long = 0
@@ -39,7 +39,7 @@ Public Class Adisyonlar
             Me.L1.Tag = NULD(DTD, bark, "a_id")
             Me.L2.Text = NULA(DTD, bark, "a_kisi_sayisi")
         End If
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
     Private Sub Btn_Ekle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Ekle.Click
         Me.Txt_FisNo.Text = ""

@@ -3,7 +3,7 @@ Imports System.IO
 Public Class Bag_Ayar
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' This closes the form without saving, so the globals keep their earlier values.
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -28,7 +28,7 @@ Public Class Bag_Ayar
         PDA_AD = TextBox5.Text : FRM = TextBox6.Text : PER = TextBox7.Text : SBE = TextBox8.Text
         METRIK = Val(TextBox9.Text)
         DB_YOL = TextBox10.Text
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub Bag_Ayar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 Public Class Masa_Tasi
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
     Private Sub Masa_Tasi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim SQL_Str As String = "", Dta As New DataTable, MasaNo As Integer = 0, MasaAdi As String = ""

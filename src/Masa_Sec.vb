@@ -14,10 +14,10 @@ Public Class Masa_Sec
         Dim CTRL As New IZGARA
         CTRL.Yeni("T")
         CTRL.Kolon_Ekle("Id", "a_id", 0 * METRIK, "")
-        CTRL.Kolon_Ekle("Masa Kodu", "a_kod", 60 * METRIK, "")
-        CTRL.Kolon_Ekle("Masa Adı", "a_adi", 100 * METRIK, "")
+        CTRL.Kolon_Ekle("Kod", "a_kod", 40 * METRIK, "")
+        CTRL.Kolon_Ekle("Masa Adı", "a_adi", 90 * METRIK, "")
         If DRM = "ON" Then
-            CTRL.Kolon_Ekle("Durum", "a_durum", 60 * METRIK, "")
+            CTRL.Kolon_Ekle("Durum", "a_durum", 55 * METRIK, "")
             Sorgu = "SELECT a_id, a_kod, a_adi, a_durum"
             Sorgu = Sorgu & " FROM " & FRM & "men_masa"
             Sorgu = Sorgu & " WHERE a_sube=" & Val(SBE)
@@ -42,10 +42,10 @@ Public Class Masa_Sec
             Me.L1.Text = NULA(DTD, bark, "a_adi")
             Me.L1.Tag = NULN(DTD, bark, "a_id")
         End If
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub Btn_Cikis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cikis.Click
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 End Class

@@ -20,7 +20,6 @@ Partial Class Urun_Sec
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel
-        Me.Label4 = New System.Windows.Forms.Label
         Me.Label5 = New System.Windows.Forms.Label
         Me.L_Yol = New System.Windows.Forms.Label
         Me.DG1 = New System.Windows.Forms.DataGrid
@@ -69,43 +68,34 @@ Partial Class Urun_Sec
         Me.Panel1.Controls.Add(Me.DG1)
         Me.Panel1.Controls.Add(Me.L_Yol)
         Me.Panel1.Controls.Add(Me.Label5)
-        Me.Panel1.Controls.Add(Me.Label4)
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(240, 268)
-        '
-        'Label4
-        '
-        Me.Label4.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.Label4.Location = New System.Drawing.Point(2, 4)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(32, 16)
-        Me.Label4.Text = "Masa"
         '
         'Label5
         '
         Me.Label5.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.Label5.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.Label5.Location = New System.Drawing.Point(36, 2)
+        Me.Label5.Location = New System.Drawing.Point(2, 2)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(202, 20)
+        Me.Label5.Size = New System.Drawing.Size(76, 18)
         Me.Label5.Text = ""
         '
         'L_Yol
         '
         Me.L_Yol.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.L_Yol.Location = New System.Drawing.Point(2, 24)
+        Me.L_Yol.Location = New System.Drawing.Point(80, 2)
         Me.L_Yol.Name = "L_Yol"
-        Me.L_Yol.Size = New System.Drawing.Size(236, 16)
+        Me.L_Yol.Size = New System.Drawing.Size(158, 18)
         Me.L_Yol.Text = ""
         '
         'DG1
         '
         Me.DG1.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.DG1.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.DG1.Location = New System.Drawing.Point(2, 40)
+        Me.DG1.Location = New System.Drawing.Point(2, 22)
         Me.DG1.Name = "DG1"
-        Me.DG1.Size = New System.Drawing.Size(236, 78)
+        Me.DG1.Size = New System.Drawing.Size(236, 90)
         Me.DG1.TabIndex = 1
         '
         'Btn_GrupSec
@@ -113,7 +103,7 @@ Partial Class Urun_Sec
         Me.Btn_GrupSec.BackColor = System.Drawing.Color.RoyalBlue
         Me.Btn_GrupSec.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Btn_GrupSec.ForeColor = System.Drawing.Color.White
-        Me.Btn_GrupSec.Location = New System.Drawing.Point(2, 120)
+        Me.Btn_GrupSec.Location = New System.Drawing.Point(2, 114)
         Me.Btn_GrupSec.Name = "Btn_GrupSec"
         Me.Btn_GrupSec.Size = New System.Drawing.Size(117, 22)
         Me.Btn_GrupSec.TabIndex = 2
@@ -124,7 +114,7 @@ Partial Class Urun_Sec
         Me.Btn_UstGrup.BackColor = System.Drawing.Color.RoyalBlue
         Me.Btn_UstGrup.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Btn_UstGrup.ForeColor = System.Drawing.Color.White
-        Me.Btn_UstGrup.Location = New System.Drawing.Point(121, 120)
+        Me.Btn_UstGrup.Location = New System.Drawing.Point(121, 114)
         Me.Btn_UstGrup.Name = "Btn_UstGrup"
         Me.Btn_UstGrup.Size = New System.Drawing.Size(117, 22)
         Me.Btn_UstGrup.TabIndex = 3
@@ -134,9 +124,9 @@ Partial Class Urun_Sec
         '
         Me.DG2.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.DG2.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.DG2.Location = New System.Drawing.Point(2, 144)
+        Me.DG2.Location = New System.Drawing.Point(2, 138)
         Me.DG2.Name = "DG2"
-        Me.DG2.Size = New System.Drawing.Size(236, 72)
+        Me.DG2.Size = New System.Drawing.Size(236, 80)
         Me.DG2.TabIndex = 4
         '
         'Btn_UrunSec
@@ -144,7 +134,7 @@ Partial Class Urun_Sec
         Me.Btn_UrunSec.BackColor = System.Drawing.Color.RoyalBlue
         Me.Btn_UrunSec.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Btn_UrunSec.ForeColor = System.Drawing.Color.White
-        Me.Btn_UrunSec.Location = New System.Drawing.Point(2, 218)
+        Me.Btn_UrunSec.Location = New System.Drawing.Point(2, 220)
         Me.Btn_UrunSec.Name = "Btn_UrunSec"
         Me.Btn_UrunSec.Size = New System.Drawing.Size(117, 22)
         Me.Btn_UrunSec.TabIndex = 5
@@ -155,7 +145,7 @@ Partial Class Urun_Sec
         Me.Btn_Secilenler.BackColor = System.Drawing.Color.RoyalBlue
         Me.Btn_Secilenler.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Btn_Secilenler.ForeColor = System.Drawing.Color.White
-        Me.Btn_Secilenler.Location = New System.Drawing.Point(121, 218)
+        Me.Btn_Secilenler.Location = New System.Drawing.Point(121, 220)
         Me.Btn_Secilenler.Name = "Btn_Secilenler"
         Me.Btn_Secilenler.Size = New System.Drawing.Size(117, 22)
         Me.Btn_Secilenler.TabIndex = 6
@@ -166,9 +156,9 @@ Partial Class Urun_Sec
         Me.Button4.BackColor = System.Drawing.Color.RoyalBlue
         Me.Button4.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Button4.ForeColor = System.Drawing.Color.White
-        Me.Button4.Location = New System.Drawing.Point(2, 242)
+        Me.Button4.Location = New System.Drawing.Point(2, 244)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(150, 24)
+        Me.Button4.Size = New System.Drawing.Size(150, 22)
         Me.Button4.TabIndex = 7
         Me.Button4.Text = "Kaydet"
         '
@@ -177,9 +167,9 @@ Partial Class Urun_Sec
         Me.Button5.BackColor = System.Drawing.Color.RoyalBlue
         Me.Button5.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Button5.ForeColor = System.Drawing.Color.White
-        Me.Button5.Location = New System.Drawing.Point(154, 242)
+        Me.Button5.Location = New System.Drawing.Point(154, 244)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(84, 24)
+        Me.Button5.Size = New System.Drawing.Size(84, 22)
         Me.Button5.TabIndex = 8
         Me.Button5.Text = "Çıkış"
         '
@@ -402,7 +392,6 @@ Partial Class Urun_Sec
 
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents L_Yol As System.Windows.Forms.Label
     Friend WithEvents DG1 As System.Windows.Forms.DataGrid

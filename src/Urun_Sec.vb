@@ -45,16 +45,16 @@ Public Class Urun_Sec
         Izgara = New IZGARA
         Izgara.Yeni("T")
         Izgara.Kolon_Ekle("Id", "a_id", 0 * METRIK, "")
-        Izgara.Kolon_Ekle("Grup Adı", "a_adi", 200 * METRIK, "")
+        Izgara.Kolon_Ekle("Grup Adı", "a_adi", 175 * METRIK, "")
         Izgara.Yukle(DG1)
 
         'Ürün Izgarası
         Izgara = New IZGARA
         Izgara.Yeni("T")
         Izgara.Kolon_Ekle("Id", "a_id", 0 * METRIK, "")
-        Izgara.Kolon_Ekle("Ü.Kod", "a_kod", 40 * METRIK, "")
-        Izgara.Kolon_Ekle("Ürün Adı", "a_adi", 120 * METRIK, "")
-        Izgara.Kolon_Ekle("Fiyat", "a_fiyat", 50 * METRIK, "")
+        Izgara.Kolon_Ekle("Ü.Kod", "a_kod", 35 * METRIK, "")
+        Izgara.Kolon_Ekle("Ürün Adı", "a_adi", 100 * METRIK, "")
+        Izgara.Kolon_Ekle("Fiyat", "a_fiyat", 40 * METRIK, "")
         Izgara.Yukle(DG2)
 
         'Seçilenler Izgarası
@@ -95,11 +95,11 @@ Public Class Urun_Sec
         For K = 1 To YuklemeSirasi
             GRP_AD(K) = Trim(NULA(GRUP_YUK_DT, 0, "a_sgrup" & K))
             SqlCumle = "SELECT a_id FROM tbl_grup" & K
-            SqlCumle = SqlCumle & " WHERE a_adi = '" & Replace(GRP_AD(K), "'", "''") & "'"
-            If K >= 2 Then SqlCumle = SqlCumle & " AND a_id1 = " & GRP_ID(1)
-            If K >= 3 Then SqlCumle = SqlCumle & " AND a_id2 = " & GRP_ID(2)
-            If K >= 4 Then SqlCumle = SqlCumle & " AND a_id3 = " & GRP_ID(3)
-            T = SQL_TABLO(SqlCumle, "T")
+            SqlCumle = SqlCumle & " WHERE a_adi = @p0"
+            If K >= 2 Then SqlCumle = SqlCumle & " AND a_id1 = @p1"
+            If K >= 3 Then SqlCumle = SqlCumle & " AND a_id2 = @p2"
+            If K >= 4 Then SqlCumle = SqlCumle & " AND a_id3 = @p3"
+            T = Yerel(SqlCumle, GRP_AD(K), GRP_ID(1), GRP_ID(2), GRP_ID(3))
             GRP_ID(K) = NULN(T, 0, "a_id")
         Next
         SEVIYE = YuklemeSirasi
@@ -109,6 +109,28 @@ Public Class Urun_Sec
 #End Region
 
 #Region " GRUP VE ÜRÜN LİSTESİ "
+    ''' <summary>
+    ''' A query on the local database, as SQL_TABLO runs it, with its values as the parameters
+    ''' @p0, @p1, ... in order.
+    ''' </summary>
+    Private Function Yerel(ByVal sql As String, ByVal ParamArray degerler() As Object) As DataTable
+        Dim ds As New DataSet
+        Using conn As New SqlCeConnection(B_SQL)
+            Try
+                conn.Open()
+                Dim sad As New SqlCeDataAdapter(sql, conn)
+                For K As Integer = 0 To degerler.Length - 1
+                    sad.SelectCommand.Parameters.AddWithValue("@p" & K, degerler(K))
+                Next
+                sad.Fill(ds, "T")
+                Return ds.Tables("T")
+            Catch ex As Exception
+                MsgBox("SQL:" & ex.Message, , "Hata")
+                Return New DataTable("T")
+            End Try
+        End Using
+    End Function
+
     ''' <summary>
     ''' Fills DG1 with the groups one level below the chosen path (the tbl_grup1 list at level 0,
     ''' nothing at level 4) and DG2 with the products whose group names match the chosen path
@@ -122,11 +144,11 @@ Public Class Urun_Sec
         'GRUPLAR
         If SEVIYE < 4 Then
             SqlCumle = "SELECT a_id, a_adi FROM tbl_grup" & (SEVIYE + 1)
-            If SEVIYE >= 1 Then SqlCumle = SqlCumle & " WHERE a_id1 = " & GRP_ID(1)
-            If SEVIYE >= 2 Then SqlCumle = SqlCumle & " AND a_id2 = " & GRP_ID(2)
-            If SEVIYE >= 3 Then SqlCumle = SqlCumle & " AND a_id3 = " & GRP_ID(3)
+            If SEVIYE >= 1 Then SqlCumle = SqlCumle & " WHERE a_id1 = @p0"
+            If SEVIYE >= 2 Then SqlCumle = SqlCumle & " AND a_id2 = @p1"
+            If SEVIYE >= 3 Then SqlCumle = SqlCumle & " AND a_id3 = @p2"
             SqlCumle = SqlCumle & " ORDER BY a_adi"
-            DT_GRP = SQL_TABLO(SqlCumle, "T")
+            DT_GRP = Yerel(SqlCumle, GRP_ID(1), GRP_ID(2), GRP_ID(3))
         Else
             DT_GRP = New DataTable("T")
             DT_GRP.Columns.Add("a_id", GetType(Long))
@@ -142,10 +164,10 @@ Public Class Urun_Sec
             ' Groups are matched to products by name, as the synchronisation matches them.
             For K = 1 To SEVIYE
                 If K = 1 Then SqlCumle = SqlCumle & " WHERE " Else SqlCumle = SqlCumle & " AND "
-                SqlCumle = SqlCumle & "(S.a_grup" & K & " = '" & Replace(GRP_AD(K), "'", "''") & "')"
+                SqlCumle = SqlCumle & "(S.a_grup" & K & " = @p" & (K - 1) & ")"
             Next
             SqlCumle = SqlCumle & " ORDER BY S.a_adi"
-            DT_URN = SQL_TABLO(SqlCumle, "T")
+            DT_URN = Yerel(SqlCumle, GRP_AD(1), GRP_AD(2), GRP_AD(3), GRP_AD(4))
         Else
             DT_URN = New DataTable("T")
             DT_URN.Columns.Add("a_id", GetType(Long))
@@ -239,8 +261,8 @@ Public Class Urun_Sec
         ' The product's notes to pick from; any other note can be typed into the box.
         Cmb_Not.Items.Clear()
         Cmb_Not.Text = ""
-        SqlCumle = "SELECT a_not FROM tbl_urundetay WHERE a_sid = " & SEC_ID & " ORDER BY a_not"
-        T = SQL_TABLO(SqlCumle, "T")
+        SqlCumle = "SELECT a_not FROM tbl_urundetay WHERE a_sid = @p0 ORDER BY a_not"
+        T = Yerel(SqlCumle, SEC_ID)
         For I = 0 To T.Rows.Count - 1
             Cmb_Not.Items.Add(NULA(T, I, "a_not"))
         Next
@@ -346,7 +368,7 @@ Public Class Urun_Sec
 
         ' Nothing chosen: nothing to save.
         If DT_SEC.Rows.Count = 0 Then
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
             Exit Sub
         End If
 
@@ -363,7 +385,7 @@ Public Class Urun_Sec
             Toplam()
             Exit Sub
         End If
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -379,8 +401,8 @@ Public Class Urun_Sec
         Dim sqlBaglantisi As SqlCeConnection
         Dim sqlKomutu As SqlCeCommand
 
-        SqlCumle = "SELECT MAX(a_sira) AS EB FROM tbl_adisyon WHERE a_mid = " & Val(Label5.Tag)
-        T = SQL_TABLO(SqlCumle, "T")
+        SqlCumle = "SELECT MAX(a_sira) AS EB FROM tbl_adisyon WHERE a_mid = @p0"
+        T = Yerel(SqlCumle, CLng(Val(Label5.Tag)))
         SIRA = NULN(T, 0, "EB")
 
         TARIH = DateTr2en(Now.ToShortDateString)
@@ -537,7 +559,7 @@ Public Class Urun_Sec
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ' Closes without saving.
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 #End Region
 

@@ -33,10 +33,10 @@ Public Class Urun_sil
         If Not SQL_Kos_TXT(Sorgu) Then
             MsgBox("Ürün Silinemedi.", 0, "Hata") : Exit Sub
         End If
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub Btn_Vazgec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Vazgec.Click
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 End Class

@@ -1004,11 +1004,11 @@ sonsecmenustok:
     Private Sub LinkLabel4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel4.Click
         ' ControlBox is off in the designer, so this link and its icon are the only way to close
         ' the form.
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
-        Me.Close()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click

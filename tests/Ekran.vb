@@ -53,7 +53,16 @@ Public Module Ekran
         If Adimlar.Count > 0 AndAlso Adimlar.Peek().Key(f) Then
             Dim adim As Action(Of Form) = Adimlar.Dequeue().Value
             If MesajKutusu(f) Then Mesajlar.Add(MesajMetni(f))
-            adim(f)
+            ' A timer does not tick again while its Tick runs: a screen that the step opens is
+            ' driven by a timer of its own.
+            Dim ic As New Timer With {.Interval = 40}
+            AddHandler ic.Tick, AddressOf Saat_Tick
+            ic.Start()
+            Try
+                adim(f)
+            Finally
+                ic.Dispose()
+            End Try
         ElseIf MesajKutusu(f) Then
             Mesajlar.Add(MesajMetni(f))
             f.DialogResult = DialogResult.OK
@@ -65,6 +74,14 @@ Public Module Ekran
             f.Close()
         End If
     End Sub
+
+    ' The row of a grid's table whose field holds the value.
+    Public Function Satir(ByVal dt As DataTable, ByVal alan As String, ByVal deger As String) As Integer
+        For i As Integer = 0 To dt.Rows.Count - 1
+            If dt.Rows(i)(alan).ToString() = deger Then Return i
+        Next
+        Throw New Exception(alan & " = " & deger & " yok")
+    End Function
 
     Public Function MesajMetni(ByVal f As Form) As String
         Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
@@ -121,6 +138,33 @@ Public Class Ortam
         v.Dispose()
     End Sub
 
+    ' The first run as a user does it: login screen, local database created and synchronised, then
+    ' the login itself (its Ana_Menu closed at once); it sets PERSON_ID and the guest-count setting.
+    Public Function Oturum(Optional ByVal kod As String = KULLANICI) As Giris
+        Dim g As Giris = Giris()
+        VeriTabani()
+        Ekranda(Of Ana_Menu)(Sub(m) Tikla(m.LinkLabel6))
+        g.TextBox1.Text = kod
+        g.Button5.PerformClick()
+        Mesajlar.Clear()
+        Return g
+    End Function
+
+    ' An open bill of the service on table masa, with lines (a_sid, a_mik, a_brf), written as the
+    ' restaurant's back office holds it. Returns the bill's id.
+    Public Function Adisyon(ByVal masa As Integer, ByVal ParamArray satirlar()() As Double) As Long
+        Calistir("INSERT INTO tbl_001_men_adisyonmas (a_mid, a_durum, a_kisi_sayisi, a_not, a_fisno, a_userid) VALUES (" & masa & ", 0, 2, 'Not " & masa & "', '', 1)")
+        Calistir("UPDATE tbl_001_men_masa SET a_durum = 'DOLU' WHERE a_id = " & masa)
+        Dim id As Long = CLng(Sorgu("SELECT MAX(a_id) FROM tbl_001_men_adisyonmas").Rows(0)(0))
+        For i As Integer = 0 To satirlar.Length - 1
+            Dim s() As Double = satirlar(i)
+            Calistir(String.Format(Globalization.CultureInfo.InvariantCulture, _
+                "INSERT INTO tbl_001_men_adisyon (a_mid, a_sira, a_sid, a_yildiz, a_adet, a_porsiyon, a_mik, a_brf, a_tut, a_userid, a_not, a_master_id) VALUES ({0}, (SELECT IFNULL(MAX(a_sira), 0) + 1 FROM tbl_001_men_adisyon WHERE a_mid = {0}), {2}, '*', {3}, 1, {3}, {4}, {5}, 1, '', {6})", _
+                masa, 0, s(0), s(1), s(2), s(1) * s(2), id))
+        Next
+        Return id
+    End Function
+
     ' The service database, read directly.
     Public Function Sorgu(ByVal sql As String) As DataTable
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & ServisDb)
@@ -132,6 +176,15 @@ Public Class Ortam
             Return dt
         End Using
     End Function
+
+    Public Sub Calistir(ByVal sql As String)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & ServisDb)
+            c.Open()
+            Using k As New Mono.Data.Sqlite.SqliteCommand(sql, c)
+                k.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())

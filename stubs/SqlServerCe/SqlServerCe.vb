@@ -59,7 +59,7 @@ Namespace Global.System.Data.SqlServerCe
     Public Class SqlCeCommand
         Implements IDisposable
 
-        Private ReadOnly Inner As SqliteCommand
+        Friend ReadOnly Inner As SqliteCommand
 
         Public Sub New(ByVal commandText As String, ByVal connection As SqlCeConnection)
             Inner = New SqliteCommand(commandText, connection.Inner)
@@ -87,8 +87,6 @@ Namespace Global.System.Data.SqlServerCe
     End Class
 
     Public Class SqlCeDataAdapter
-        Private ReadOnly sorgu As String
-        Private ReadOnly baglanti As SqlCeConnection
 
         ' The program writes dates as month.day.year text ('01.01.2011', '12.15.20', with ' HH:mm' for
         ' times). SQL CE reads them as dates and refuses text that is none.
@@ -97,34 +95,33 @@ Namespace Global.System.Data.SqlServerCe
             "yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm:ss.FFFFFFF"}
 
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As SqlCeConnection)
-            sorgu = selectCommandText
-            baglanti = selectConnection
+            SelectCommand = New SqlCeCommand(selectCommandText, selectConnection)
         End Sub
+
+        Public ReadOnly Property SelectCommand As SqlCeCommand
 
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
             Dim tablo As New DataTable(srcTable)
-            Using komut As New SqliteCommand(sorgu, baglanti.Inner)
-                Using okuyucu As SqliteDataReader = komut.ExecuteReader()
-                    Dim tarih(okuyucu.FieldCount - 1) As Boolean
+            Using okuyucu As SqliteDataReader = SelectCommand.Inner.ExecuteReader()
+                Dim tarih(okuyucu.FieldCount - 1) As Boolean
+                For i As Integer = 0 To okuyucu.FieldCount - 1
+                    tarih(i) = String.Equals(okuyucu.GetDataTypeName(i), "datetime", StringComparison.OrdinalIgnoreCase)
+                    tablo.Columns.Add(okuyucu.GetName(i), If(tarih(i), GetType(DateTime), okuyucu.GetFieldType(i)))
+                Next
+                While okuyucu.Read()
+                    Dim satir As DataRow = tablo.NewRow()
                     For i As Integer = 0 To okuyucu.FieldCount - 1
-                        tarih(i) = String.Equals(okuyucu.GetDataTypeName(i), "datetime", StringComparison.OrdinalIgnoreCase)
-                        tablo.Columns.Add(okuyucu.GetName(i), If(tarih(i), GetType(DateTime), okuyucu.GetFieldType(i)))
+                        If okuyucu.IsDBNull(i) Then
+                            satir(i) = DBNull.Value
+                        ElseIf tarih(i) Then
+                            satir(i) = DateTime.ParseExact(okuyucu.GetString(i).Trim(), TarihBicimleri, _
+                                Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None)
+                        Else
+                            satir(i) = okuyucu.GetValue(i)
+                        End If
                     Next
-                    While okuyucu.Read()
-                        Dim satir As DataRow = tablo.NewRow()
-                        For i As Integer = 0 To okuyucu.FieldCount - 1
-                            If okuyucu.IsDBNull(i) Then
-                                satir(i) = DBNull.Value
-                            ElseIf tarih(i) Then
-                                satir(i) = DateTime.ParseExact(okuyucu.GetString(i).Trim(), TarihBicimleri, _
-                                    Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None)
-                            Else
-                                satir(i) = okuyucu.GetValue(i)
-                            End If
-                        Next
-                        tablo.Rows.Add(satir)
-                    End While
-                End Using
+                    tablo.Rows.Add(satir)
+                End While
             End Using
             If dataSet.Tables.Contains(srcTable) Then dataSet.Tables.Remove(srcTable)
             dataSet.Tables.Add(tablo)
