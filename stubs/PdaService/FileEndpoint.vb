@@ -2,7 +2,8 @@
 ' callers: the exchange-folder side. The client puts komut.txt there, one line: a 10-character
 ' key and the command. The service takes it (and deletes it), and writes the answer as
 ' sonuc.txt, UTF-8, the key first; it writes a temporary file and renames it, so the client never
-' reads half an answer, and only when no sonuc.txt is there (the client deletes it after reading).
+' reads half an answer. A sonuc.txt still there is from an exchange the client gave up on (a
+' timeout or a key it did not expect): the new answer replaces it.
 Public Class FileEndpoint
 
     Private Const KeyLength As Integer = 10
@@ -55,7 +56,7 @@ Public Class FileEndpoint
             pending = svc.Handle(command).ForFile(key)
         End If
 
-        If File.Exists(answerFile) Then Return
+        If File.Exists(answerFile) Then File.Delete(answerFile)
         File.WriteAllText(tempFile, pending, New UTF8Encoding(False))
         File.Move(tempFile, answerFile)
         pending = Nothing
