@@ -132,7 +132,7 @@ Public Class AdisyonOFF
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        ' Closes this form.
+        ' Closes this form by disposing it.
         Me.Close() : Me.Dispose()
     End Sub
 

@@ -292,7 +292,7 @@ Public Class AdisyonON
 
 #Region " BUTTON4 ÇIK "
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' Closing the form ends its dialog and returns to the menu.
+        ' Disposing the form closes the screen.
         Me.Close() : Me.Dispose()
     End Sub
 #End Region
