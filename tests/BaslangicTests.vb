@@ -81,13 +81,17 @@ Public Class BaslangicTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Giris_ondalik_virgulde_bolgesel_ayar_uyarir()
+    ' A decimal comma breaks the number in the test insert; a month/day/year short date gives a
+    ' day where the database reads the month, which it refuses.
+    <Theory>
+    <InlineData("tr-TR", "[3.14 Nokta Virgül 3,14]")>
+    <InlineData("en-US", "[31.12.2011 Tarih]")>
+    Public Sub Giris_bolgesel_ayar_hatasinda_uyarir(ByVal kultur As String, ByVal uyari As String)
         Using o As New Ortam()
             Dim g As Giris = o.Giris()
             o.VeriTabani()
             Dim eski As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(kultur)
             Try
                 Ekranda(Of Ana_Menu)(Sub(m) Tikla(m.LinkLabel6))
                 g.TextBox1.Text = KULLANICI
@@ -95,7 +99,7 @@ Public Class BaslangicTests
             Finally
                 Threading.Thread.CurrentThread.CurrentCulture = eski
             End Try
-            Assert.Contains("Ulusal Ayarlarınızı Kontrol Ediniz. [3.14 Nokta Virgül 3,14]", Mesajlar)
+            Assert.Contains("Ulusal Ayarlarınızı Kontrol Ediniz. " & uyari, Mesajlar)
         End Using
     End Sub
 

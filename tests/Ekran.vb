@@ -103,6 +103,7 @@ Public Class Ortam
         Takas = Path.Combine(Klasor, "takas") & "/"
         Directory.CreateDirectory(Takas)
         Directory.SetCurrentDirectory(Klasor)
+        PERSON_ID = 0
         ServisDb = Path.Combine(Klasor, "servis.db")
         Dim dinle As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         dinle.Start()
