@@ -407,6 +407,7 @@ Public Class AdisyonOFF
             AD.L1 = L_AdsNo
             AD.Label1.Tag = Val(Label5.Tag)
             AD.DTD = T
+            L_AdsNo.Tag = ""
             AD.ShowDialog()
 
             If Val(L_AdsNo.Tag) = 0 Then

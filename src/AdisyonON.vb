@@ -213,6 +213,7 @@ Public Class AdisyonON
                     S.L2 = Label2
                     S.Label1.Tag = Val(Label5.Tag)
                     S.DTD = DTR
+                    L_AdsNo.Tag = ""
                     S.ShowDialog()
                     ' A zero bill number after the chooser clears the table selection.
                     If Val(L_AdsNo.Tag) = 0 Then

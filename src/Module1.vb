@@ -379,7 +379,7 @@ CIKIS:
         Dim YIL As String = ""
         GUN = Mid(G, 1, 2)
         AY = Mid(G, 4, 2)
-        YIL = Mid(G, 7, 2)
+        YIL = Right(G, 2)
         DateTr2en = AY & "." & GUN & "." & YIL
     End Function
     ''------------------------------------------------------------------------------------

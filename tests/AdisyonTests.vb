@@ -64,6 +64,7 @@ Public Class AdisyonTests
             Assert.Equal("Buzlu", NULA(dt, Satir(dt, "a_adi", "Ayran"), "a_not"))
             Assert.Equal("550.00", f.Label3.Text)
             Assert.Equal(New Object() {2L, KULLANICI_ID}, New Object() {NULN(dt, 0, "a_sira"), NULN(dt, 0, "a_userid")})
+            Assert.Equal(Now.Year, CDate(dt.Rows(0)("a_tarih")).Year)
         End Using
     End Sub
 
@@ -133,6 +134,14 @@ Public Class AdisyonTests
             g.Show()
             Assert.Equal("", g.Label5.Text)
             Assert.Equal(0, Val(g.Label5.Tag))
+
+            ' After a table with a bill, Çıkış in the bill chooser of a table with two leaves no table and no bill.
+            o.Adisyon(3) : o.Adisyon(3)
+            MasaSec("Masa 3")
+            Ekranda(Of Adisyonlar)(Sub(a) a.Btn_Cikis.PerformClick())
+            f.Button3.PerformClick()
+            Assert.True(Bitti)
+            Assert.Equal(New Object() {"", 0.0}, New Object() {f.Label5.Text, Val(f.L_AdsNo.Tag)})
         End Using
     End Sub
 

@@ -126,22 +126,36 @@ Public Class ServisTests
             Dim g As Giris = o.Giris()
             o.VeriTabani()
             PERSON_ID = KULLANICI_ID
+            Dim id As Long = o.Adisyon(2)
+            SQL_KOS("INSERT INTO tbl_adisyon (a_mid, a_sira, a_sid, a_yildiz, a_adet, a_porsiyon, a_mik, a_brf, a_tut, a_tarih, a_saat, a_userid, a_not, a_master_id) VALUES (3, 1, 4, '-', 1, 1, 1, 20, 20, '12.15.26', '12.15.26 12:00', 1, '', 0)")
             SQL_KOS("INSERT INTO tbl_adisyon (a_mid, a_sira, a_sid, a_yildiz, a_adet, a_porsiyon, a_mik, a_brf, a_tut, a_tarih, a_saat, a_userid, a_not, a_master_id) VALUES (2, 1, 4, '-', 2, 1, 2, 20, 40, '12.15.26', '12.15.26 12:00', 1, '', 0)")
             SQL_KOS("INSERT INTO tbl_adisyon (a_mid, a_sira, a_sid, a_yildiz, a_adet, a_porsiyon, a_mik, a_brf, a_tut, a_tarih, a_saat, a_userid, a_not, a_master_id) VALUES (2, 2, 6, '-', 3, 1, 3, 12.5, 37.5, '12.15.26', '12.15.26 12:00', 1, '', 0)")
             Dim f As New AdisyonOFF
             f.Show()
-            f.DG1.CurrentCell = New DataGridCell(0, 0)
+            f.DG1.CurrentCell = New DataGridCell(Satir(f.DG1.DataSource, "a_adi", "Masa 2"), 0)
             f.Button8.PerformClick()
             Assert.Equal("77.50", f.Label3.Text)
             f.Button2.PerformClick()
             Assert.Equal("Veriler Sisteme Gönderildi.", Mesajlar.Last())
-            Assert.Equal(0, SQL_TABLO("SELECT a_mid FROM tbl_adisyon", "T").Rows.Count)
+            Assert.Equal(1, SQL_TABLO("SELECT a_mid FROM tbl_adisyon", "T").Rows.Count)
             Assert.Equal(0, o.Sorgu("SELECT a_pda FROM tbl_001_men_pdasiparis").Rows.Count)
             Dim satirlar As DataTable = o.Sorgu("SELECT a_sid, a_mik, a_tut, a_master_id FROM tbl_001_men_adisyon WHERE a_mid = 2 ORDER BY a_sid")
             Assert.Equal(2, satirlar.Rows.Count)
             Assert.Equal(37.5, CDbl(satirlar.Rows(1)(2)))
-            Assert.Equal(o.Sorgu("SELECT a_id FROM tbl_001_men_adisyonmas WHERE a_mid = 2 AND a_durum = 0").Rows(0)(0).ToString(), satirlar.Rows(0)(3).ToString())
+            Assert.Equal(id.ToString(), satirlar.Rows(0)(3).ToString())
             Assert.Equal("DOLU", o.Sorgu("SELECT a_durum FROM tbl_001_men_masa WHERE a_id = 2").Rows(0)(0))
+
+            ' A table with two open bills, the chooser left with Çıkış: nothing is sent, the local rows stay.
+            o.Adisyon(3) : o.Adisyon(3)
+            Mesajlar.Clear()
+            f.DG1.CurrentCell = New DataGridCell(0, 0)
+            f.Button8.PerformClick()
+            Ekranda(Of Adisyonlar)(Sub(a) a.Btn_Cikis.PerformClick())
+            f.Button2.PerformClick()
+            Assert.True(Bitti)
+            Assert.Empty(Mesajlar)
+            Assert.Equal(1, SQL_TABLO("SELECT a_mid FROM tbl_adisyon WHERE a_mid = 3", "T").Rows.Count)
+            Assert.Equal(2, o.Sorgu("SELECT a_id FROM tbl_001_men_adisyon").Rows.Count)
         End Using
     End Sub
 End Class

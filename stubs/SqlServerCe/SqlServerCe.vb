@@ -88,7 +88,7 @@ Namespace Global.System.Data.SqlServerCe
 
     Public Class SqlCeDataAdapter
 
-        ' The program writes dates as month.day.year text ('01.01.2011', '12.15.20', with ' HH:mm' for
+        ' The program writes dates as month.day.year text ('01.01.2011', '12.15.26', with ' HH:mm' for
         ' times). SQL CE reads them as dates and refuses text that is none.
         Private Shared ReadOnly TarihBicimleri As String() = { _
             "M.d.yy", "M.d.yyyy", "M.d.yy H:mm", "M.d.yyyy H:mm", "M.d.yy H:mm:ss", "M.d.yyyy H:mm:ss", _
