@@ -155,6 +155,11 @@ Public Class Urun_Sec
             DT_GRP.Columns.Add("a_adi", GetType(String))
         End If
         DG1.DataSource = DT_GRP
+        ' A refilled grid keeps the rows highlighted before: only its current row stays highlighted.
+        For I = 0 To DT_GRP.Rows.Count - 1
+            DG1.UnSelect(I)
+        Next
+        DG1_CurrentCellChanged(DG1, EventArgs.Empty)
 
         'ÜRÜNLER
         If SEVIYE >= 1 Then
@@ -183,6 +188,10 @@ Public Class Urun_Sec
             End If
         Next
         DG2.DataSource = DT_URN
+        For I = 0 To DT_URN.Rows.Count - 1
+            DG2.UnSelect(I)
+        Next
+        DG2_CurrentCellChanged(DG2, EventArgs.Empty)
 
         'YOL
         L_Yol.Text = ""
@@ -268,10 +277,10 @@ Public Class Urun_Sec
         Next
 
         KeyPad1.TX = Txt_Adet
-        Panel2.BringToFront()
-        Panel2.Visible = True
         Panel2.Size = New Size(240 * METRIK, 268 * METRIK)
         Panel2.Location = New Point(0, 0)
+        Panel2.BringToFront()
+        Panel2.Visible = True
         Txt_Adet.Focus()
     End Sub
 
@@ -290,9 +299,13 @@ Public Class Urun_Sec
 
         ADET = Val(Txt_Adet.Text)
         POR = Val(Txt_Porsiyon.Text)
-        ' An empty quantity is read as 0 by Val.
+        ' An empty quantity or portion is read as 0 by Val.
         If ADET = 0 Then
             MsgBox("Adet Girilmemiş.", , "Uyarı")
+            Exit Sub
+        End If
+        If POR = 0 Then
+            MsgBox("Porsiyon Girilmemiş.", , "Uyarı")
             Exit Sub
         End If
 
@@ -331,10 +344,10 @@ Public Class Urun_Sec
 
     Private Sub Btn_Secilenler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Secilenler.Click
         Toplam()
-        Panel3.BringToFront()
-        Panel3.Visible = True
         Panel3.Size = New Size(240 * METRIK, 268 * METRIK)
         Panel3.Location = New Point(0, 0)
+        Panel3.BringToFront()
+        Panel3.Visible = True
     End Sub
 
     Private Sub Btn_Cikar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cikar.Click

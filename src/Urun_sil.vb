@@ -1,6 +1,6 @@
 Public Class Urun_sil
     ' Set by AdisyonON before ShowDialog: Label5.Tag the product id (a_sid), Label6.Tag the line's
-    ' quantity, Label10 the table id, Label11 the line's a_sira, L_AdsNo the bill id, TextBox1 the
+    ' quantity, Label1.Tag its portion, Label10 the table id, Label11 the line's a_sira, L_AdsNo the bill id, TextBox1 the
     ' quantity to cancel.
 
     Private Sub Urun_sil_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -24,8 +24,10 @@ Public Class Urun_sil
             ' The whole quantity removes the line.
             Sorgu = "DELETE FROM " & FRM & "men_adisyon" & Kosul
         Else
-            ' SET reads the old a_mik on both sides, so a_tut follows the lowered quantity.
+            ' SET reads the old a_mik throughout, so a_tut and a_adet (count of portions) follow
+            ' the lowered quantity.
             Sorgu = "UPDATE " & FRM & "men_adisyon SET"
+            Sorgu = Sorgu & " a_adet = (a_mik - " & Val(TextBox1.Text) & ") / " & Val(Label1.Tag) & ","
             Sorgu = Sorgu & " a_mik = a_mik - " & Val(TextBox1.Text) & ","
             Sorgu = Sorgu & " a_tut = a_brf * (a_mik - " & Val(TextBox1.Text) & ")"
             Sorgu = Sorgu & Kosul

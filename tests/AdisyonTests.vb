@@ -9,8 +9,8 @@ Public Class AdisyonTests
                              End Sub)
     End Sub
 
-    ' Adds one product line in the product screen: the group path, the product, quantity and note.
-    Private Shared Sub UrunEkle(ByVal u As Urun_Sec, ByVal grup As String, ByVal urun As String, ByVal adet As String, Optional ByVal notu As String = "")
+    ' Adds one product line in the product screen: the group path, the product, quantity, note and portion.
+    Private Shared Sub UrunEkle(ByVal u As Urun_Sec, ByVal grup As String, ByVal urun As String, ByVal adet As String, Optional ByVal notu As String = "", Optional ByVal porsiyon As String = "1")
         If grup <> "" Then
             u.DG1.CurrentCell = New DataGridCell(Satir(u.DG1.DataSource, "a_adi", grup), 1)
             u.Btn_GrupSec.PerformClick()
@@ -18,6 +18,7 @@ Public Class AdisyonTests
         u.DG2.CurrentCell = New DataGridCell(Satir(u.DG2.DataSource, "a_adi", urun), 1)
         u.Btn_UrunSec.PerformClick()
         u.Txt_Adet.Text = adet
+        u.Txt_Porsiyon.Text = porsiyon
         u.Cmb_Not.Text = notu
         u.Btn_Ekle.PerformClick()
         If grup <> "" Then u.Btn_UstGrup.PerformClick()
@@ -43,11 +44,10 @@ Public Class AdisyonTests
             Assert.Equal("Masa 3", f.Label5.Text)
             Assert.Equal(3L, CLng(f.Label5.Tag))
 
-            Dim red As String = Nothing
             Ekranda(Of Urun_Sec)(Sub(u)
                                      Assert.Equal("Kaydet", u.Button4.Text)
                                      UrunEkle(u, "İçecekler", "Ayran", "0")
-                                     red = Mesajlar.LastOrDefault()
+                                     UrunEkle(u, "İçecekler", "Ayran", "2", porsiyon:="")
                                      u.Btn_Vazgec.PerformClick()
                                      UrunEkle(u, "İçecekler", "Ayran", "2", "Buzlu")
                                      UrunEkle(u, "Yemekler", "Adana Kebap", "3")
@@ -55,7 +55,7 @@ Public Class AdisyonTests
                                  End Sub)
             f.Button1.PerformClick()
             Assert.True(Bitti)
-            Assert.Equal("Adet Girilmemiş.", red)
+            Assert.Equal({"Adet Girilmemiş.", "Porsiyon Girilmemiş."}, Mesajlar)
             Dim dt As DataTable = f.DG0.DataSource
             Assert.Equal(2, dt.Rows.Count)
             Dim kebap As Integer = Satir(dt, "a_adi", "Adana Kebap")
@@ -165,7 +165,7 @@ Public Class AdisyonTests
             f.Button14.PerformClick()
             Assert.Equal("Silinecek Miktar Satırdaki Miktardan Büyük Olamaz.", Mesajlar.Single())
             dt = f.DG0.DataSource
-            Assert.Equal(3.0, NULD(dt, Satir(dt, "a_adi", "Ayran"), "a_mik"))
+            Assert.Equal({3.0, 3.0}, {NULD(dt, Satir(dt, "a_adi", "Ayran"), "a_mik"), NULD(dt, Satir(dt, "a_adi", "Ayran"), "a_adet")})
             Assert.Equal("400.00", f.Label3.Text)
 
             f.DG0.CurrentCell = New DataGridCell(Satir(dt, "a_adi", "Adana Kebap"), 5)
