@@ -141,6 +141,15 @@ Public Class Urun_Sec
         Dim K As Integer = 0
         Dim I As Integer = 0
 
+        ' A refilled grid keeps the rows highlighted before: they are cleared, and only the new
+        ' list's current row is highlighted.
+        For I = 0 To DT_GRP.Rows.Count - 1
+            DG1.UnSelect(I)
+        Next
+        For I = 0 To DT_URN.Rows.Count - 1
+            DG2.UnSelect(I)
+        Next
+
         'GRUPLAR
         If SEVIYE < 4 Then
             SqlCumle = "SELECT a_id, a_adi FROM tbl_grup" & (SEVIYE + 1)
@@ -155,11 +164,7 @@ Public Class Urun_Sec
             DT_GRP.Columns.Add("a_adi", GetType(String))
         End If
         DG1.DataSource = DT_GRP
-        ' A refilled grid keeps the rows highlighted before: only its current row stays highlighted.
-        For I = 0 To DT_GRP.Rows.Count - 1
-            DG1.UnSelect(I)
-        Next
-        DG1_CurrentCellChanged(DG1, EventArgs.Empty)
+        If DT_GRP.Rows.Count > 0 Then DG1_CurrentCellChanged(DG1, EventArgs.Empty)
 
         'ÜRÜNLER
         If SEVIYE >= 1 Then
@@ -188,10 +193,7 @@ Public Class Urun_Sec
             End If
         Next
         DG2.DataSource = DT_URN
-        For I = 0 To DT_URN.Rows.Count - 1
-            DG2.UnSelect(I)
-        Next
-        DG2_CurrentCellChanged(DG2, EventArgs.Empty)
+        If DT_URN.Rows.Count > 0 Then DG2_CurrentCellChanged(DG2, EventArgs.Empty)
 
         'YOL
         L_Yol.Text = ""
