@@ -15,7 +15,6 @@ Partial Class hak
         Me.Label1.Location = New System.Drawing.Point(9, 40)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(213, 40)
-        Me.Label1.Text = "LannoLix Resto Adisyon 8.0.10"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Button1

@@ -128,11 +128,11 @@ Public Class BaslangicTests
     <Fact>
     Public Sub Baslik_linki_hakkinda_kutusunu_acar_dugmesi_kapatir()
         Using o As New Ortam(servisli:=False)
-            Dim tasarim As String = New Giris().LinkLabel7.Text
+            Dim bilgi As New ApplicationServices.AssemblyInfo(GetType(hak).Assembly)
             Dim g As Giris = o.Giris()
             Tikla(g.LinkLabel7)
             Dim h As hak = Application.OpenForms.OfType(Of hak)().Single()
-            Assert.Equal(tasarim, h.Label1.Text)
+            Assert.Equal(bilgi.Title & " " & bilgi.Version.ToString(3), h.Label1.Text)
             h.Button1.PerformClick()
             Assert.True(h.IsDisposed)
         End Using
