@@ -10,4 +10,4 @@ mkdir -p takas
 mono ../stubs/PdaService/bin/Debug/net48/PdaService.exe servis.db http://127.0.0.1:8080/Service.asmx takas/ &
 servis=$!
 trap 'kill $servis' EXIT
-MONO_IOMAP=all LANG=de_CH.UTF-8 mono ../src/bin/Debug/net48/tordevia.exe
+FONTCONFIG_FILE=$PWD/../fonts.conf MONO_IOMAP=all LANG=de_CH.UTF-8 mono ../src/bin/Debug/net48/tordevia.exe

@@ -80,7 +80,7 @@ Partial Class Ana_Menu
         Me.LinkLabel2.Size = New System.Drawing.Size(53, 29)
         Me.LinkLabel2.TabIndex = 54
         Me.LinkLabel2.Text = "Online Adisyon"
-        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkLabel3
         '
@@ -91,7 +91,7 @@ Partial Class Ana_Menu
         Me.LinkLabel3.Size = New System.Drawing.Size(53, 30)
         Me.LinkLabel3.TabIndex = 55
         Me.LinkLabel3.Text = "Masa Taşı"
-        Me.LinkLabel3.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel3.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkLabel4
         '
@@ -102,7 +102,7 @@ Partial Class Ana_Menu
         Me.LinkLabel4.Size = New System.Drawing.Size(56, 30)
         Me.LinkLabel4.TabIndex = 56
         Me.LinkLabel4.Text = "Veri Transfer"
-        Me.LinkLabel4.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel4.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkLabel5
         '
@@ -113,7 +113,7 @@ Partial Class Ana_Menu
         Me.LinkLabel5.Size = New System.Drawing.Size(53, 30)
         Me.LinkLabel5.TabIndex = 58
         Me.LinkLabel5.Text = "Tahsilat İşlemleri"
-        Me.LinkLabel5.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel5.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.LinkLabel5.Visible = False
         '
         'PictureBox4
@@ -133,7 +133,7 @@ Partial Class Ana_Menu
         Me.LinkLabel1.Size = New System.Drawing.Size(53, 30)
         Me.LinkLabel1.TabIndex = 61
         Me.LinkLabel1.Text = "Offline Adisyon"
-        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'PictureBox5
         '
@@ -152,7 +152,7 @@ Partial Class Ana_Menu
         Me.LinkLabel6.Size = New System.Drawing.Size(53, 30)
         Me.LinkLabel6.TabIndex = 64
         Me.LinkLabel6.Text = "Çıkış"
-        Me.LinkLabel6.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel6.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'PictureBox6
         '

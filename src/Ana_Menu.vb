@@ -32,7 +32,7 @@ Public Class Ana_Menu
         Close() : Dispose()
     End Sub
 
-    Private Sub LinkLabel6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel6.Click
+    Private Sub LinkLabel6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel6.LinkClicked
         Close() : Dispose()
     End Sub
 

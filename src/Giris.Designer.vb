@@ -45,7 +45,7 @@ Partial Class Giris
         Me.LinkLabel7.Size = New System.Drawing.Size(215, 16)
         Me.LinkLabel7.TabIndex = 11
         Me.LinkLabel7.Text = "LannoLix Resto Adisyon 8.0.10"
-        Me.LinkLabel7.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel7.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'PictureBox1
         '
@@ -100,7 +100,7 @@ Partial Class Giris
         Me.LinkLabel1.Size = New System.Drawing.Size(85, 18)
         Me.LinkLabel1.TabIndex = 47
         Me.LinkLabel1.Text = "Veri Aktarımları"
-        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'KeyPad1
         '
@@ -134,7 +134,7 @@ Partial Class Giris
         Me.LinkLabel2.Size = New System.Drawing.Size(86, 18)
         Me.LinkLabel2.TabIndex = 53
         Me.LinkLabel2.Text = "Bağlantı Ayarları"
-        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'PictureBox4
         '

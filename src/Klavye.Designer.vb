@@ -86,7 +86,7 @@ Partial Class Klavye
         Me.B_Q.Size = New System.Drawing.Size(20, 20)
         Me.B_Q.TabIndex = 53
         Me.B_Q.Text = "Q"
-        Me.B_Q.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Q.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_W
         '
@@ -97,7 +97,7 @@ Partial Class Klavye
         Me.B_W.Size = New System.Drawing.Size(20, 20)
         Me.B_W.TabIndex = 52
         Me.B_W.Text = "W"
-        Me.B_W.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_W.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_E
         '
@@ -108,7 +108,7 @@ Partial Class Klavye
         Me.B_E.Size = New System.Drawing.Size(20, 20)
         Me.B_E.TabIndex = 51
         Me.B_E.Text = "E"
-        Me.B_E.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_E.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_R
         '
@@ -119,7 +119,7 @@ Partial Class Klavye
         Me.B_R.Size = New System.Drawing.Size(20, 20)
         Me.B_R.TabIndex = 50
         Me.B_R.Text = "R"
-        Me.B_R.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_R.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_T
         '
@@ -130,7 +130,7 @@ Partial Class Klavye
         Me.B_T.Size = New System.Drawing.Size(20, 20)
         Me.B_T.TabIndex = 49
         Me.B_T.Text = "T"
-        Me.B_T.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_T.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_U
         '
@@ -141,7 +141,7 @@ Partial Class Klavye
         Me.B_U.Size = New System.Drawing.Size(20, 20)
         Me.B_U.TabIndex = 48
         Me.B_U.Text = "U"
-        Me.B_U.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_U.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_I
         '
@@ -152,7 +152,7 @@ Partial Class Klavye
         Me.B_I.Size = New System.Drawing.Size(20, 20)
         Me.B_I.TabIndex = 47
         Me.B_I.Text = "I"
-        Me.B_I.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_I.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_O
         '
@@ -163,7 +163,7 @@ Partial Class Klavye
         Me.B_O.Size = New System.Drawing.Size(19, 20)
         Me.B_O.TabIndex = 46
         Me.B_O.Text = "O"
-        Me.B_O.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_O.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_P
         '
@@ -174,7 +174,7 @@ Partial Class Klavye
         Me.B_P.Size = New System.Drawing.Size(19, 20)
         Me.B_P.TabIndex = 45
         Me.B_P.Text = "P"
-        Me.B_P.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_P.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_L
         '
@@ -185,7 +185,7 @@ Partial Class Klavye
         Me.B_L.Size = New System.Drawing.Size(19, 20)
         Me.B_L.TabIndex = 36
         Me.B_L.Text = "L"
-        Me.B_L.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_L.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_K
         '
@@ -196,7 +196,7 @@ Partial Class Klavye
         Me.B_K.Size = New System.Drawing.Size(20, 20)
         Me.B_K.TabIndex = 37
         Me.B_K.Text = "K"
-        Me.B_K.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_K.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_J
         '
@@ -207,7 +207,7 @@ Partial Class Klavye
         Me.B_J.Size = New System.Drawing.Size(20, 20)
         Me.B_J.TabIndex = 38
         Me.B_J.Text = "J"
-        Me.B_J.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_J.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_H
         '
@@ -218,7 +218,7 @@ Partial Class Klavye
         Me.B_H.Size = New System.Drawing.Size(20, 20)
         Me.B_H.TabIndex = 39
         Me.B_H.Text = "H"
-        Me.B_H.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_H.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_G
         '
@@ -229,7 +229,7 @@ Partial Class Klavye
         Me.B_G.Size = New System.Drawing.Size(20, 20)
         Me.B_G.TabIndex = 40
         Me.B_G.Text = "G"
-        Me.B_G.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_G.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_F
         '
@@ -240,7 +240,7 @@ Partial Class Klavye
         Me.B_F.Size = New System.Drawing.Size(20, 20)
         Me.B_F.TabIndex = 41
         Me.B_F.Text = "F"
-        Me.B_F.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_F.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_D
         '
@@ -251,7 +251,7 @@ Partial Class Klavye
         Me.B_D.Size = New System.Drawing.Size(20, 20)
         Me.B_D.TabIndex = 42
         Me.B_D.Text = "D"
-        Me.B_D.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_D.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_S
         '
@@ -262,7 +262,7 @@ Partial Class Klavye
         Me.B_S.Size = New System.Drawing.Size(20, 20)
         Me.B_S.TabIndex = 43
         Me.B_S.Text = "S"
-        Me.B_S.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_S.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_A
         '
@@ -273,7 +273,7 @@ Partial Class Klavye
         Me.B_A.Size = New System.Drawing.Size(20, 20)
         Me.B_A.TabIndex = 44
         Me.B_A.Text = "A"
-        Me.B_A.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_A.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Cn
         '
@@ -284,7 +284,7 @@ Partial Class Klavye
         Me.B_Cn.Size = New System.Drawing.Size(19, 20)
         Me.B_Cn.TabIndex = 27
         Me.B_Cn.Text = "Ç"
-        Me.B_Cn.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Cn.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_On
         '
@@ -295,7 +295,7 @@ Partial Class Klavye
         Me.B_On.Size = New System.Drawing.Size(20, 20)
         Me.B_On.TabIndex = 28
         Me.B_On.Text = "Ö"
-        Me.B_On.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_On.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_M
         '
@@ -306,7 +306,7 @@ Partial Class Klavye
         Me.B_M.Size = New System.Drawing.Size(20, 20)
         Me.B_M.TabIndex = 29
         Me.B_M.Text = "M"
-        Me.B_M.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_M.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_N
         '
@@ -317,7 +317,7 @@ Partial Class Klavye
         Me.B_N.Size = New System.Drawing.Size(20, 20)
         Me.B_N.TabIndex = 30
         Me.B_N.Text = "N"
-        Me.B_N.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_N.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_B
         '
@@ -328,7 +328,7 @@ Partial Class Klavye
         Me.B_B.Size = New System.Drawing.Size(20, 20)
         Me.B_B.TabIndex = 31
         Me.B_B.Text = "B"
-        Me.B_B.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_B.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_V
         '
@@ -339,7 +339,7 @@ Partial Class Klavye
         Me.B_V.Size = New System.Drawing.Size(20, 20)
         Me.B_V.TabIndex = 32
         Me.B_V.Text = "V"
-        Me.B_V.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_V.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_C
         '
@@ -350,7 +350,7 @@ Partial Class Klavye
         Me.B_C.Size = New System.Drawing.Size(20, 20)
         Me.B_C.TabIndex = 33
         Me.B_C.Text = "C"
-        Me.B_C.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_C.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_X
         '
@@ -361,7 +361,7 @@ Partial Class Klavye
         Me.B_X.Size = New System.Drawing.Size(20, 20)
         Me.B_X.TabIndex = 34
         Me.B_X.Text = "X"
-        Me.B_X.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_X.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Z
         '
@@ -372,7 +372,7 @@ Partial Class Klavye
         Me.B_Z.Size = New System.Drawing.Size(20, 20)
         Me.B_Z.TabIndex = 35
         Me.B_Z.Text = "Z"
-        Me.B_Z.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Z.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_AD
         '
@@ -383,7 +383,7 @@ Partial Class Klavye
         Me.B_AD.Size = New System.Drawing.Size(19, 20)
         Me.B_AD.TabIndex = 18
         Me.B_AD.Text = "@"
-        Me.B_AD.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_AD.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Virgul
         '
@@ -394,7 +394,7 @@ Partial Class Klavye
         Me.B_Virgul.Size = New System.Drawing.Size(20, 20)
         Me.B_Virgul.TabIndex = 19
         Me.B_Virgul.Text = ","
-        Me.B_Virgul.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Virgul.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_nokta
         '
@@ -405,7 +405,7 @@ Partial Class Klavye
         Me.B_nokta.Size = New System.Drawing.Size(20, 20)
         Me.B_nokta.TabIndex = 20
         Me.B_nokta.Text = "."
-        Me.B_nokta.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_nokta.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_nn
         '
@@ -416,7 +416,7 @@ Partial Class Klavye
         Me.B_nn.Size = New System.Drawing.Size(20, 20)
         Me.B_nn.TabIndex = 21
         Me.B_nn.Text = ":"
-        Me.B_nn.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_nn.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_nV
         '
@@ -427,7 +427,7 @@ Partial Class Klavye
         Me.B_nV.Size = New System.Drawing.Size(20, 20)
         Me.B_nV.TabIndex = 22
         Me.B_nV.Text = ";"
-        Me.B_nV.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_nV.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_In
         '
@@ -438,7 +438,7 @@ Partial Class Klavye
         Me.B_In.Size = New System.Drawing.Size(19, 20)
         Me.B_In.TabIndex = 23
         Me.B_In.Text = "İ"
-        Me.B_In.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_In.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Sn
         '
@@ -449,7 +449,7 @@ Partial Class Klavye
         Me.B_Sn.Size = New System.Drawing.Size(19, 20)
         Me.B_Sn.TabIndex = 24
         Me.B_Sn.Text = "Ş"
-        Me.B_Sn.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Sn.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Un
         '
@@ -460,7 +460,7 @@ Partial Class Klavye
         Me.B_Un.Size = New System.Drawing.Size(19, 20)
         Me.B_Un.TabIndex = 25
         Me.B_Un.Text = "Ü"
-        Me.B_Un.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Un.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Gn
         '
@@ -471,7 +471,7 @@ Partial Class Klavye
         Me.B_Gn.Size = New System.Drawing.Size(19, 20)
         Me.B_Gn.TabIndex = 26
         Me.B_Gn.Text = "Ğ"
-        Me.B_Gn.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Gn.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_9
         '
@@ -483,7 +483,7 @@ Partial Class Klavye
         Me.B_9.Size = New System.Drawing.Size(19, 20)
         Me.B_9.TabIndex = 9
         Me.B_9.Text = "9"
-        Me.B_9.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_9.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_8
         '
@@ -495,7 +495,7 @@ Partial Class Klavye
         Me.B_8.Size = New System.Drawing.Size(20, 20)
         Me.B_8.TabIndex = 10
         Me.B_8.Text = "8"
-        Me.B_8.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_8.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_7
         '
@@ -507,7 +507,7 @@ Partial Class Klavye
         Me.B_7.Size = New System.Drawing.Size(20, 20)
         Me.B_7.TabIndex = 11
         Me.B_7.Text = "7"
-        Me.B_7.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_7.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_6
         '
@@ -519,7 +519,7 @@ Partial Class Klavye
         Me.B_6.Size = New System.Drawing.Size(20, 20)
         Me.B_6.TabIndex = 12
         Me.B_6.Text = "6"
-        Me.B_6.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_6.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_5
         '
@@ -531,7 +531,7 @@ Partial Class Klavye
         Me.B_5.Size = New System.Drawing.Size(20, 20)
         Me.B_5.TabIndex = 13
         Me.B_5.Text = "5"
-        Me.B_5.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_5.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_4
         '
@@ -543,7 +543,7 @@ Partial Class Klavye
         Me.B_4.Size = New System.Drawing.Size(20, 20)
         Me.B_4.TabIndex = 14
         Me.B_4.Text = "4"
-        Me.B_4.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_4.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_3
         '
@@ -555,7 +555,7 @@ Partial Class Klavye
         Me.B_3.Size = New System.Drawing.Size(20, 20)
         Me.B_3.TabIndex = 15
         Me.B_3.Text = "3"
-        Me.B_3.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_3.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_2
         '
@@ -567,7 +567,7 @@ Partial Class Klavye
         Me.B_2.Size = New System.Drawing.Size(20, 20)
         Me.B_2.TabIndex = 16
         Me.B_2.Text = "2"
-        Me.B_2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_1
         '
@@ -579,7 +579,7 @@ Partial Class Klavye
         Me.B_1.Size = New System.Drawing.Size(20, 20)
         Me.B_1.TabIndex = 17
         Me.B_1.Text = "1"
-        Me.B_1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_0
         '
@@ -591,7 +591,7 @@ Partial Class Klavye
         Me.B_0.Size = New System.Drawing.Size(20, 20)
         Me.B_0.TabIndex = 8
         Me.B_0.Text = "0"
-        Me.B_0.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_0.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Eksi
         '
@@ -602,7 +602,7 @@ Partial Class Klavye
         Me.B_Eksi.Size = New System.Drawing.Size(20, 20)
         Me.B_Eksi.TabIndex = 6
         Me.B_Eksi.Text = "-"
-        Me.B_Eksi.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Eksi.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Arti
         '
@@ -613,7 +613,7 @@ Partial Class Klavye
         Me.B_Arti.Size = New System.Drawing.Size(20, 20)
         Me.B_Arti.TabIndex = 7
         Me.B_Arti.Text = "+"
-        Me.B_Arti.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Arti.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Carp
         '
@@ -624,7 +624,7 @@ Partial Class Klavye
         Me.B_Carp.Size = New System.Drawing.Size(20, 20)
         Me.B_Carp.TabIndex = 4
         Me.B_Carp.Text = "*"
-        Me.B_Carp.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Carp.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Bol
         '
@@ -635,7 +635,7 @@ Partial Class Klavye
         Me.B_Bol.Size = New System.Drawing.Size(20, 20)
         Me.B_Bol.TabIndex = 5
         Me.B_Bol.Text = "/"
-        Me.B_Bol.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Bol.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Sil
         '
@@ -647,7 +647,7 @@ Partial Class Klavye
         Me.B_Sil.Size = New System.Drawing.Size(41, 20)
         Me.B_Sil.TabIndex = 3
         Me.B_Sil.Text = "<Sil"
-        Me.B_Sil.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Sil.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Bos
         '
@@ -658,7 +658,7 @@ Partial Class Klavye
         Me.B_Bos.Size = New System.Drawing.Size(82, 20)
         Me.B_Bos.TabIndex = 2
         Me.B_Bos.Text = "Boşluk"
-        Me.B_Bos.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Bos.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'B_Enter
         '
@@ -670,7 +670,7 @@ Partial Class Klavye
         Me.B_Enter.Size = New System.Drawing.Size(61, 20)
         Me.B_Enter.TabIndex = 1
         Me.B_Enter.Text = "Enter"
-        Me.B_Enter.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Enter.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkLabel1
         '
@@ -692,7 +692,7 @@ Partial Class Klavye
         Me.B_Y.Size = New System.Drawing.Size(20, 20)
         Me.B_Y.TabIndex = 55
         Me.B_Y.Text = "Y"
-        Me.B_Y.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.B_Y.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkLabel2
         '
@@ -704,7 +704,7 @@ Partial Class Klavye
         Me.LinkLabel2.Size = New System.Drawing.Size(20, 17)
         Me.LinkLabel2.TabIndex = 56
         Me.LinkLabel2.Text = "X"
-        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'Klavye
         '

@@ -69,7 +69,7 @@ Partial Class sqldb
         Me.LinkLabel3.Size = New System.Drawing.Size(112, 19)
         Me.LinkLabel3.TabIndex = 56
         Me.LinkLabel3.Text = "Veri Senkronizasyonu"
-        Me.LinkLabel3.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel3.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkLabel1
         '
@@ -80,7 +80,7 @@ Partial Class sqldb
         Me.LinkLabel1.Size = New System.Drawing.Size(106, 19)
         Me.LinkLabel1.TabIndex = 57
         Me.LinkLabel1.Text = "Veri Tabanını Oluştur"
-        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'PictureBox1
         '
@@ -99,7 +99,7 @@ Partial Class sqldb
         Me.LinkLabel2.Size = New System.Drawing.Size(109, 21)
         Me.LinkLabel2.TabIndex = 63
         Me.LinkLabel2.Text = "Veri Tabanını Onar"
-        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'PictureBox2
         '
@@ -118,7 +118,7 @@ Partial Class sqldb
         Me.LinkLabel4.Size = New System.Drawing.Size(109, 21)
         Me.LinkLabel4.TabIndex = 69
         Me.LinkLabel4.Text = "Çıkış"
-        Me.LinkLabel4.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LinkLabel4.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'PictureBox3
         '

@@ -1001,7 +1001,7 @@ sonsecmenustok:
         onar_db()
     End Sub
 
-    Private Sub LinkLabel4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel4.Click
+    Private Sub LinkLabel4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel4.LinkClicked
         ' ControlBox is off in the designer, so this link and its icon are the only way to close
         ' the form.
         Me.Close() : Me.Dispose()

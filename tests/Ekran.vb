@@ -26,9 +26,12 @@ Public Module Ekran
             Function(f) TypeOf f Is T, Sub(f) adim(DirectCast(f, T))))
     End Sub
 
-    ' Raises a control's Click as a tap does (links and pictures have no PerformClick).
+    ' Raises a control's Click, and then a link's LinkClicked, as a tap does (links and pictures
+    ' have no PerformClick).
     Public Sub Tikla(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+        If TypeOf c Is LinkLabel Then GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic) _
+            .Invoke(c, New Object() {New LinkLabelLinkClickedEventArgs(CType(c, LinkLabel).Links(0))})
     End Sub
 
     Public Sub Basla()

@@ -4,6 +4,6 @@
 set -eu
 cd "$(dirname "$0")/.."
 dotnet build tests/tordevia.Tests.vbproj -nologo -v q
-export MONO_IOMAP=all LANG=de_CH.UTF-8
+export MONO_IOMAP=all LANG=de_CH.UTF-8 FONTCONFIG_FILE=$PWD/fonts.conf
 mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
     tests/bin/Debug/net48/tordevia.Tests.dll -parallel none -noshadow "$@"
