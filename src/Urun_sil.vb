@@ -1,7 +1,7 @@
 Public Class Urun_sil
     ' Set by AdisyonON before ShowDialog: Label5.Tag the product id (a_sid), Label6.Tag the line's
-    ' quantity, Label1.Tag its portion, Label10 the table id, Label11 the line's a_sira, L_AdsNo the bill id, TextBox1 the
-    ' quantity to cancel.
+    ' quantity, Label1.Tag its portion, Label10 the table id, Label11 the line's a_sira, L_AdsNo
+    ' the bill id, TextBox1 the quantity to cancel.
 
     Private Sub Urun_sil_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The keypad writes its digits into TextBox1.

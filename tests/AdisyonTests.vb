@@ -165,7 +165,8 @@ Public Class AdisyonTests
             f.Button14.PerformClick()
             Assert.Equal("Silinecek Miktar Satırdaki Miktardan Büyük Olamaz.", Mesajlar.Single())
             dt = f.DG0.DataSource
-            Assert.Equal({3.0, 3.0}, {NULD(dt, Satir(dt, "a_adi", "Ayran"), "a_mik"), NULD(dt, Satir(dt, "a_adi", "Ayran"), "a_adet")})
+            Dim ayran As Integer = Satir(dt, "a_adi", "Ayran")
+            Assert.Equal({3.0, 3.0}, {NULD(dt, ayran, "a_mik"), NULD(dt, ayran, "a_adet")})
             Assert.Equal("400.00", f.Label3.Text)
 
             f.DG0.CurrentCell = New DataGridCell(Satir(dt, "a_adi", "Adana Kebap"), 5)
