@@ -316,12 +316,12 @@ Public Class AdisyonOFF
 
         'En Son veriyi buluyoruz
         PDA_STR = "SELECT MAX(a_sira) AS EB"
-        ' Sequence numbers for this device name start at the current server maximum and rise by
-        ' one per row. For example, a maximum of 7 and three rows gives 7, 8 and 9.
+        ' Sequence numbers for this device name start one above the current server maximum and
+        ' rise by one per row. For example, a maximum of 7 and three rows gives 8, 9 and 10.
         PDA_STR = PDA_STR & " FROM " & FRM & "men_pdasiparis"
         PDA_STR = PDA_STR & " WHERE (a_pda = '" & Replace(PDA_AD, "'", "''") & "')"
         T = SQL_Tablo_TXT(PDA_STR, "T")
-        PDA_MAX = NULN(T, 0, "EB")
+        PDA_MAX = NULN(T, 0, "EB") + 1
 
         For DV = 0 To T1.Rows.Count - 1
             PDA_STR = ""

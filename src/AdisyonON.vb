@@ -54,12 +54,13 @@ Public Class AdisyonON
             Sorgu = Sorgu & " WHERE M1.a_id=" & Val(Label5.Tag) & " AND M1.a_sube=" & Val(sbe) & ""
             GTBL = SQL_Tablo_TXT(Sorgu, "T")
             ' A merged table is redirected to the table it was merged into (a_amid). All later
-            ' queries then use that table's id and name. The right outer joins keep the M1 row
-            ' even when no merge record exists.
+            ' queries then use that table's id and name, and its open bill is looked up again.
+            ' The right outer joins keep the M1 row even when no merge record exists.
             If NULA(GTBL, 0, "a_durum") = "BIRLESIK" Then
                 Label5.Tag = NULN(GTBL, 0, "a_amid")
                 Label5.Text = NULA(GTBL, 0, "ADI")
                 MsgBox("Seçilen Masa Birleştirilmiş")
+                Adisyon_Bul(1)
             Else
                 Label5.Tag = NULN(GTBL, 0, "a_id")
                 Label5.Text = NULA(GTBL, 0, "a_adi")
@@ -109,12 +110,12 @@ Public Class AdisyonON
             GTBL = SQL_Tablo_TXT(Sorgu, "T")
             DG0.DataSource = GTBL
 
-            Label3.Text = "0"
+            Dim toplam As Double = 0
             For sayac = 0 To GTBL.Rows.Count
-                Label3.Text = Val(Label3.Text) + NULD(GTBL, sayac, "a_tut")
+                toplam = toplam + NULD(GTBL, sayac, "a_tut")
             Next
             ' For example, 1234.5 is shown as "1,234.50".
-            Label3.Text = Format(Val(Label3.Text), "##,###.#0")
+            Label3.Text = Format(toplam, "##,###.#0")
             ' The Tag keeps the item row count. It is 0 when offline.
             Label3.Tag = GTBL.Rows.Count
             DG0.Visible = True

@@ -180,7 +180,7 @@ Public Class Giris
             Exit Sub
         End If
 
-        Ulusal_test()
+        If Ulusal_test() = False Then Exit Sub
 
         TextBox1.Text = ""
         PERSON_ID = NULN(TBL01, 0, "a_id")

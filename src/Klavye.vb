@@ -444,8 +444,8 @@ Public Class Klavye
                 lng = TXBOX.SelectionLength
 
                 ' A selection is replaced by the key. The caret lands one place past the selection
-                ' start because IL holds at most one character.
-                If lng > 0 Then
+                ' start because IL holds one character. A key filtered out leaves the selection.
+                If lng > 0 And IL <> "" Then
                     ilk = Mid(TXBOX.Text, 1, sst)
                     syd = TXBOX.SelectedText
                     ssss = Mid(TXBOX.Text, sst + lng + 1, Len(TXBOX.Text))
@@ -454,13 +454,14 @@ Public Class Klavye
                     TXBOX.SelectionStart = sst + 1
                 Else
                     ' Insert at the caret. For "abcd" with the caret at 2 and key "X", "ab" + "X"
-                    ' + "cd" gives "abXcd" and the caret moves to 3.
+                    ' + "cd" gives "abXcd" and the caret moves to 3. A key filtered out to ""
+                    ' leaves the caret where it was.
                     ilk = Mid(TXBOX.Text, 1, sst)
                     syd = TXBOX.SelectedText
                     ssss = Mid(TXBOX.Text, sst + 1, Len(TXBOX.Text))
                     syd = IL
                     TXBOX.Text = ilk & syd & ssss
-                    TXBOX.SelectionStart = sst + 1
+                    TXBOX.SelectionStart = sst + Len(IL)
                 End If
             Catch ex As Exception
 

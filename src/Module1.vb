@@ -119,7 +119,8 @@ Module Module1
             sirano = -1
             For k3 = 1 To 64
                 bytes = stream.Read(data, sirano + 1, 1000)
-                gelen = System.Text.Encoding.ASCII.GetString(data, sirano + 1, 1000)
+                If bytes = 0 Then Exit For
+                gelen = System.Text.Encoding.ASCII.GetString(data, sirano + 1, bytes)
                 TOPLAM = TOPLAM & gelen
                 If sirano < 0 Then sirano = 0
                 sirano = sirano + 1000
@@ -173,7 +174,8 @@ CE_Tablo:
             sirano = -1
             For k3 = 1 To 64
                 bytes = stream.Read(data, sirano + 1, 1000)
-                gelen = System.Text.Encoding.ASCII.GetString(data, sirano + 1, 1000)
+                If bytes = 0 Then Exit For
+                gelen = System.Text.Encoding.ASCII.GetString(data, sirano + 1, bytes)
                 TOPLAM = TOPLAM & gelen
                 If sirano < 0 Then sirano = 0
                 sirano = sirano + 1000
@@ -463,7 +465,7 @@ CIKIS:
                 Exit Function
             End If
             s = New String(" ", (UZ - Len(veri)) \ 2)
-            k = New String(" ", (UZ - Len(veri)) \ 2)
+            k = New String(" ", UZ - Len(veri) - Len(s))
             Yasla = s & veri & k
         Else
             'BILINMIYOR
@@ -647,6 +649,7 @@ CIKIS:
         Dim kolon As Integer
         Dim satir As String
         Dim anahtar As String
+        Dim oku As System.IO.StreamReader = Nothing
         Dim WDT As DataTable = New DataTable
         If SQL_TUR = "WEB" Then
             Cursor.Current = Cursors.WaitCursor
@@ -688,12 +691,17 @@ CIKIS:
                 End If
                 Try
                     If System.IO.File.Exists(FL_YOL & "sonuc.txt") Then
-                        Dim oku As New System.IO.StreamReader(FL_YOL & "sonuc.txt")
+                        oku = New System.IO.StreamReader(FL_YOL & "sonuc.txt")
                         Do
                             satir = oku.ReadLine
                             If satir = "" Then Exit Do
                             sayac = sayac + 1
                             If sayac = 1 AndAlso satir <> anahtar Then
+                                oku.Close()
+                                Try
+                                    System.IO.File.Delete(FL_YOL & "sonuc.txt")
+                                Catch ex As Exception
+                                End Try
                                 Cursor.Current = Cursors.Default
                                 MsgBox("Senkron Hatası : " & satir & " <> " & anahtar)
                                 Return New DataTable
@@ -732,6 +740,16 @@ CIKIS:
                         Exit Function
                     End If
                 Catch ex As Exception
+                    ' A result file that was opened but cannot be parsed is given up, not read again.
+                    If oku IsNot Nothing Then
+                        oku.Close()
+                        Try
+                            System.IO.File.Delete(FL_YOL & "sonuc.txt")
+                        Catch ex2 As Exception
+                        End Try
+                        Cursor.Current = Cursors.Default
+                        Return New DataTable
+                    End If
                 End Try
                 son = DateTime.Now
             Loop
@@ -865,6 +883,7 @@ CIKIS:
         Dim cevap As String = ""
         Using ws As New PdaWs.Service
             cevap = ws.SQL_WEB_Komut(SQ, "Tablom")
+            If cevap = "" Then Return False
             SQL_Kos_WEB = CBool(cevap)
         End Using
     End Function

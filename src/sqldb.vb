@@ -26,9 +26,9 @@ Public Class sqldb
         sql += " WHERE(a_id = 1)"
         dt = SQL_Tablo_TXT(sql, "T")
 
-        ' This section has no row-count check. The local men_tanim is always cleared and given one
-        ' a_kisisay row, whose value comes from row 0 of the server result through NULN even when
-        ' that result is empty.
+        ' Like the other sections, an empty server result leaves the local men_tanim in place.
+        ' Otherwise it is cleared and given one a_kisisay row from row 0 of the server result.
+        If dt.Rows.Count = 0 Then GoTo sonfirma
         sql = "DELETE FROM men_tanim"
         Try
             sqlKomutu = New SqlCeCommand(sql, sqlBaglantisi)
@@ -53,6 +53,7 @@ Public Class sqldb
         Catch ex As Exception
             Beep()
         End Try
+sonfirma:
 
         'KULLANICILAR
         sql = ""
@@ -742,18 +743,21 @@ sonsecmenustok:
         End Select
         SYSTEM.WINDOWS.FORMS.CURSOR.CURRENT = Cursors.WaitCursor
         Try
-            ' File.Delete does nothing when the file is missing. If the delete fails, the error is
-            ' ignored and CreateDatabase below throws because the file still exists. That error is
-            ' ignored too, so the CREATE TABLE statements then run against the old database.
+            ' File.Delete does nothing when the file is missing. If the delete or the creation
+            ' fails, the cursor is reset, the message is shown and the tables are not created.
             File.Delete(DB_YOL)
         Catch ex As Exception
-
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         Dim Engine As SqlCeEngine = New SqlCeEngine(B_SQL)
         Try
             Engine.CreateDatabase()
         Catch ex As Exception
-
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         'Firma Bilgileri

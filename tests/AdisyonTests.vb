@@ -126,6 +126,14 @@ Public Class AdisyonTests
             Assert.Equal(2, CType(f.DG0.DataSource, DataTable).Rows.Count)
             Assert.Equal("250.00", f.Label3.Text)
 
+            ' Table 1 merged into table 2 shows table 2's bill.
+            o.Calistir("UPDATE tbl_001_men_masa SET a_durum = 'BIRLESIK' WHERE a_id = 1")
+            o.Calistir("INSERT INTO tbl_001_men_masbir (a_ymid, a_amid) VALUES (1, 2)")
+            MasaSec("Masa 1")
+            f.Button3.PerformClick()
+            Assert.Equal({"Seçilen Masa Birleştirilmiş"}, Mesajlar)
+            Assert.Equal(New Object() {2L, id, 2}, New Object() {CLng(f.Label5.Tag), CLng(f.L_AdsNo.Tag), CType(f.DG0.DataSource, DataTable).Rows.Count})
+
             Ekranda(Of Masa_Sec)(Sub(m)
                                      Assert.Equal("DOLU", NULA(m.DTD, 1, "a_durum"))
                                      m.Btn_Cikis.PerformClick()

@@ -21,6 +21,21 @@ Public Class ServisTests
     End Sub
 
     <Fact>
+    Public Sub Servis_yanitsizken_sorgu_bos_komut_basarisiz_doner()
+        Using o As New Ortam("FILE", False)
+            o.Giris()
+            ' The result of an exchange given up on, under another key, is read once and removed.
+            File.WriteAllText(o.Takas & "sonuc.txt", "ABCDEFGHIJ" & vbCrLf & "a_id" & vbTab & vbCrLf)
+            Assert.Equal(0, SQL_Tablo_TXT("SELECT a_id FROM " & FRM & "men_masa", "T").Columns.Count)
+            Assert.StartsWith("Senkron Hatası", Mesajlar.Last())
+            Assert.False(File.Exists(o.Takas & "sonuc.txt"))
+            ' The web service out of reach: the command fails.
+            SQL_TUR = "WEB"
+            Assert.False(SQL_Kos_TXT("UPDATE " & FRM & "men_masa SET a_kisisay = 9 WHERE a_id = 2"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Senkron_sube_secimine_gore_yerel_tablolari_doldurur()
         Using o As New Ortam()
             o.Calistir("INSERT INTO tbl_user (a_id, a_kod, a_adi, a_sifre) VALUES (3, '301', 'Başka Şube', 'x')")
@@ -37,11 +52,14 @@ Public Class ServisTests
             Assert.Equal("1", NULA(SQL_TABLO("SELECT a_deger FROM men_tanim WHERE a_alan = 'a_kisisay'", "T"), 0, "a_deger"))
             Assert.Equal(4, SQL_TABLO("SELECT a_sid FROM men_smenugstok", "T").Rows.Count)
 
+            ' The firm record gone from the server: the local guest-count setting stays.
+            o.Calistir("DELETE FROM tbl_001_men_tanim")
             Dim v As New sqldb
             v.Show()
             v.CheckBox1.Checked = False
             Tikla(v.LinkLabel3)
             Assert.Equal(3, SQL_TABLO("SELECT a_id FROM tbl_user", "T").Rows.Count)
+            Assert.Equal("1", NULA(SQL_TABLO("SELECT a_deger FROM men_tanim WHERE a_alan = 'a_kisisay'", "T"), 0, "a_deger"))
         End Using
     End Sub
 
@@ -127,6 +145,9 @@ Public Class ServisTests
             o.VeriTabani()
             PERSON_ID = KULLANICI_ID
             Dim id As Long = o.Adisyon(2)
+            ' A row of an interrupted send is still on the server, which keeps one row per device and number.
+            o.Calistir("CREATE UNIQUE INDEX pda_sira ON tbl_001_men_pdasiparis (a_pda, a_sira)")
+            o.Calistir("INSERT INTO tbl_001_men_pdasiparis (a_pda, a_sira, a_mid, a_sid, a_mik, a_brf, a_tut, a_yildiz, a_master_id) VALUES ('PDA1', 7, 1, 4, 1, 20, 20, '-', 0)")
             SQL_KOS("INSERT INTO tbl_adisyon (a_mid, a_sira, a_sid, a_yildiz, a_adet, a_porsiyon, a_mik, a_brf, a_tut, a_tarih, a_saat, a_userid, a_not, a_master_id) VALUES (3, 1, 4, '-', 1, 1, 1, 20, 20, '12.15.26', '12.15.26 12:00', 1, '', 0)")
             SQL_KOS("INSERT INTO tbl_adisyon (a_mid, a_sira, a_sid, a_yildiz, a_adet, a_porsiyon, a_mik, a_brf, a_tut, a_tarih, a_saat, a_userid, a_not, a_master_id) VALUES (2, 1, 4, '-', 2, 1, 2, 20, 40, '12.15.26', '12.15.26 12:00', 1, '', 0)")
             SQL_KOS("INSERT INTO tbl_adisyon (a_mid, a_sira, a_sid, a_yildiz, a_adet, a_porsiyon, a_mik, a_brf, a_tut, a_tarih, a_saat, a_userid, a_not, a_master_id) VALUES (2, 2, 6, '-', 3, 1, 3, 12.5, 37.5, '12.15.26', '12.15.26 12:00', 1, '', 0)")
@@ -155,7 +176,7 @@ Public Class ServisTests
             Assert.True(Bitti)
             Assert.Empty(Mesajlar)
             Assert.Equal(1, SQL_TABLO("SELECT a_mid FROM tbl_adisyon WHERE a_mid = 3", "T").Rows.Count)
-            Assert.Equal(2, o.Sorgu("SELECT a_id FROM tbl_001_men_adisyon").Rows.Count)
+            Assert.Equal(0, o.Sorgu("SELECT a_id FROM tbl_001_men_adisyon WHERE a_mid = 3").Rows.Count)
         End Using
     End Sub
 End Class
