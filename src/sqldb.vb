@@ -273,7 +273,7 @@ sonfiyat:
         sql += " HAVING (T.a_adi <> '') AND (COUNT(S.a_grup1) > 0)"
         sql += " ORDER BY T.a_adi"
         dt = SQL_Tablo_TXT(sql, "T")
-        If dt.Rows.Count = 0 Then GoTo sonuser1
+        If dt.Rows.Count = 0 Then GoTo songrup1
         sql = "DELETE FROM tbl_grup1"
         Try
             sqlKomutu = New SqlCeCommand(sql, sqlBaglantisi)
@@ -301,7 +301,7 @@ sonfiyat:
             Label2.Text = "Grup1 " & i + 1 & " / " & dt.Rows.Count
             Label2.Refresh()
         Next
-sonuser1:
+songrup1:
 
         'GRUP2
         sql = ""
@@ -320,7 +320,7 @@ sonuser1:
         sql += " HAVING (T.a_adi <> '') AND (COUNT(S.a_grup2) > 0)"
         sql += " ORDER BY T.a_adi"
         dt = SQL_Tablo_TXT(sql, "T")
-        If dt.Rows.Count = 0 Then GoTo sonuser2
+        If dt.Rows.Count = 0 Then GoTo songrup2
         sql = "DELETE FROM tbl_grup2"
         Try
             sqlKomutu = New SqlCeCommand(sql, sqlBaglantisi)
@@ -353,7 +353,7 @@ sonuser1:
             Label2.Refresh()
         Next
 
-sonuser2:
+songrup2:
 
         'GRUP3
         sql = ""
@@ -372,7 +372,7 @@ sonuser2:
         sql += " HAVING (T.a_adi <> '') AND (COUNT(S.a_grup3) > 0)"
         sql += " ORDER BY T.a_adi"
         dt = SQL_Tablo_TXT(sql, "T")
-        If dt.Rows.Count = 0 Then GoTo sonuser3
+        If dt.Rows.Count = 0 Then GoTo songrup3
         sql = "DELETE FROM tbl_grup3"
         Try
             sqlKomutu = New SqlCeCommand(sql, sqlBaglantisi)
@@ -405,7 +405,7 @@ sonuser2:
             Label2.Text = "Grup3 " & i + 1 & " / " & dt.Rows.Count
             Label2.Refresh()
         Next
-sonuser3:
+songrup3:
 
         'GRUP4
         sql = ""
@@ -424,7 +424,7 @@ sonuser3:
         sql += " HAVING (T.a_adi <> '') AND (COUNT(S.a_grup4) > 0)"
         sql += " ORDER BY T.a_adi"
         dt = SQL_Tablo_TXT(sql, "T")
-        If dt.Rows.Count = 0 Then GoTo sonuser4
+        If dt.Rows.Count = 0 Then GoTo songrup4
         sql = "DELETE FROM tbl_grup4"
         Try
             sqlKomutu = New SqlCeCommand(sql, sqlBaglantisi)
@@ -459,7 +459,7 @@ sonuser3:
             Label2.Text = "Grup4 " & i + 1 & " / " & dt.Rows.Count
             Label2.Refresh()
         Next
-sonuser4:
+songrup4:
 
         'MEKAN
         sql = ""
@@ -713,7 +713,7 @@ sonsecmenustok:
                 Exit Sub
         End Select
 
-        SYSTEM.WINDOWS.FORMS.CURSOR.CURRENT = Cursors.WaitCursor
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         Dim Engine As SqlCeEngine = New SqlCeEngine(B_SQL)
         Try
             ' Passing Nothing repairs the file in place through the engine's own connection
@@ -741,7 +741,7 @@ sonsecmenustok:
             Case MsgBoxResult.No
                 Exit Sub
         End Select
-        SYSTEM.WINDOWS.FORMS.CURSOR.CURRENT = Cursors.WaitCursor
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         Try
             ' File.Delete does nothing when the file is missing. If the delete or the creation
             ' fails, the cursor is reset, the message is shown and the tables are not created.
