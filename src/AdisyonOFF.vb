@@ -20,7 +20,7 @@ Public Class AdisyonOFF
         DG1.DataSource = T
     End Sub
 
-    Private Sub MasaSec2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AdisyonOFF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Panel2.Location = New Point(3, 3)
         Panel3.Location = New Point(3, 3)
         Panel3.Visible = False

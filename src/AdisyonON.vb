@@ -8,7 +8,7 @@ Public Class AdisyonON
 
 #Region " FORM CONTROL <<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<< "
 #Region " FORM LOAD "
-    Private Sub MasaSec_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AdisyonON_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim IZ As New IZGARA : IZ.Yeni("T")
         ' The columns with width 0 carry ids (a_mid, a_sira, a_sid, a_userid). Button14 reads
         ' these ids from GTBL by row number.
@@ -51,7 +51,7 @@ Public Class AdisyonON
             Sorgu = Sorgu & " " & FRM & "men_masa AS M2 RIGHT OUTER JOIN"
             Sorgu = Sorgu & " " & FRM & "men_masbir AS MB ON M2.a_id = MB.a_amid RIGHT OUTER JOIN"
             Sorgu = Sorgu & " " & FRM & "men_masa AS M1 ON MB.a_ymid = M1.a_id"
-            Sorgu = Sorgu & " WHERE M1.a_id=" & Val(Label5.Tag) & " AND M1.a_sube=" & Val(sbe) & ""
+            Sorgu = Sorgu & " WHERE M1.a_id=" & Val(Label5.Tag) & " AND M1.a_sube=" & Val(SBE) & ""
             GTBL = SQL_Tablo_TXT(Sorgu, "T")
             ' A merged table is redirected to the table it was merged into (a_amid). All later
             ' queries then use that table's id and name, and its open bill is looked up again.
@@ -271,17 +271,13 @@ Public Class AdisyonON
 #End Region
 
 #Region " MASA SEÇ BUTON "
-    ''' <summary>
-    ''' The local FRM here is the table picker form. It hides the name FRM that the queries
-    ''' elsewhere use as a table-name prefix, so FRM cannot be used in a query inside this method.
-    ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim Sorgu As String = ""
         Dim DTR As New DataTable
 
-        Dim FRM As New Masa_Sec
-        FRM.L1 = Label5 : FRM.DRM = "ON"
-        FRM.ShowDialog()
+        Dim MS As New Masa_Sec
+        MS.L1 = Label5 : MS.DRM = "ON"
+        MS.ShowDialog()
         ' This has to run before bul_adisyon, because the item query filters on L_AdsNo.Tag, which
         ' Adisyon_Bul sets.
         Adisyon_Bul(1)
