@@ -1,11 +1,11 @@
 Public Class Giris
 
     Private Sub LinkLabel7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel7.Click
-        Dim frmInputPanelForm As hak = New hak
-        frmInputPanelForm.Show()
+        Dim frm As hak = New hak
+        frm.Show()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Giris_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         Dim SLINE As String = ""
         Dim DBSL As String = ""
@@ -126,7 +126,7 @@ Public Class Giris
 
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Giris_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Up Then
         End If
         If e.KeyCode = Windows.Forms.Keys.Down Then
@@ -185,8 +185,8 @@ Public Class Giris
         TextBox1.Text = ""
         PERSON_ID = NULN(TBL01, 0, "a_id")
 
-        Dim frmInputPanelForm As Ana_Menu = New Ana_Menu
-        frmInputPanelForm.ShowDialog()
+        Dim frm As Ana_Menu = New Ana_Menu
+        frm.ShowDialog()
         Me.Show()
     End Sub
 
@@ -267,31 +267,31 @@ Public Class Giris
     End Sub
 
     Private Sub LinkLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim frmInputPanelForm As sqldb = New sqldb
-        frmInputPanelForm.Show()
+        Dim frm As sqldb = New sqldb
+        frm.Show()
     End Sub
 
     Private Sub LinkLabel1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel1.Click
-        Dim frmInputPanelForm As sqldb = New sqldb
-        frmInputPanelForm.ShowDialog()
+        Dim frm As sqldb = New sqldb
+        frm.ShowDialog()
         Me.Show()
     End Sub
 
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
-        Dim frmInputPanelForm As sqldb = New sqldb
-        frmInputPanelForm.ShowDialog()
+        Dim frm As sqldb = New sqldb
+        frm.ShowDialog()
         Me.Show()
     End Sub
 
     Private Sub LinkLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel2.Click
-        Dim frmInputPanelForm As Bag_Ayar = New Bag_Ayar
-        frmInputPanelForm.ShowDialog()
+        Dim frm As Bag_Ayar = New Bag_Ayar
+        frm.ShowDialog()
         Me.Show()
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
-        Dim frmInputPanelForm As Bag_Ayar = New Bag_Ayar
-        frmInputPanelForm.ShowDialog()
+        Dim frm As Bag_Ayar = New Bag_Ayar
+        frm.ShowDialog()
         Me.Show()
     End Sub
 End Class
