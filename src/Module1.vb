@@ -166,7 +166,7 @@ CE_Tablo:
             Dim stream As System.Net.Sockets.NetworkStream = client.GetStream()
             stream.Write(data, 0, data.Length)
             'VERI
-            data = New [Byte](64000) {}
+            data = New [Byte](Module1.BufLen) {}
             Dim bytes As Int32
             responseData = [String].Empty
             gelen = ""
@@ -185,13 +185,13 @@ CE_Tablo:
             client.Close()
         Catch e As ArgumentNullException
             MsgBox(e.Message)
-            GoTo CE_Tablo
+            GoTo HATA
         Catch e As System.Net.Sockets.SocketException
             MsgBox(e.Message)
-            GoTo CE_Tablo
+            GoTo HATA
         End Try
         Exit Function
-CE_Tablo:
+HATA:
         CE_veriyolla = "HATA"
     End Function
     ''-----------------------------------------------------------------------------------
@@ -214,8 +214,7 @@ CE_Tablo:
             tmp = Mid(V, 1, InStr(V, Chr(10)) - 1)
             V = Mid(V, InStr(V, Chr(10)) + 1, Len(V))
         Catch ex As Exception
-            Dim trr As DataTable = New DataTable
-            Return trr
+            Return New DataTable
         End Try
         'Tum Suturlar eklenir
         While InStr(tmp, Chr(9)) > 0
@@ -998,7 +997,7 @@ CIKIS:
             client.Close()
         Catch eArg As ArgumentNullException
         Catch eSoc As System.Net.Sockets.SocketException
-            MsgBox(eSoc.Message.ToString)
+            MsgBox(eSoc.Message)
         End Try
         Return DTT
     End Function
@@ -1058,7 +1057,7 @@ CIKIS:
             client.Close()
         Catch eArg As ArgumentNullException
         Catch eSoc As System.Net.Sockets.SocketException
-            MsgBox(eSoc.Message.ToString)
+            MsgBox(eSoc.Message)
             XXSQL_Gonder = False
         End Try
     End Function
@@ -1129,7 +1128,7 @@ KOM:
         Catch eArg As ArgumentNullException
         Catch eSoc As System.Net.Sockets.SocketException
             XXSQL_Gonder_Blok = False
-            MsgBox(eSoc.Message.ToString)
+            MsgBox(eSoc.Message)
         End Try
     End Function
     ''------------------------------------------------------------------------------------
