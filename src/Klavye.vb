@@ -29,11 +29,11 @@ Public Class Klavye
         Dim IL As String = ""
         Dim syd As String = ""
         Dim ilk As String = ""
-        Dim ssss As String = ""
+        Dim son As String = ""
         Dim sst As Integer = 0
         Dim lng As Integer = 0
 
-        Dim oo As New LinkLabel
+        Dim tus As LinkLabel
         ' The case comes only from the first letter of LinkLabel1's caption: "B" gives upper case,
         ' "K" or anything else gives lower case. A new caption must keep that first letter.
         If Mid(LinkLabel1.Text, 1, 1) = "B" Then
@@ -44,8 +44,8 @@ Public Class Klavye
         End If
         ' Keys are told apart by the sender's Name, so renaming a label in the designer drops it
         ' into no Case. IL then stays "", and nothing visible is typed.
-        oo = sender
-        Harf = oo.Name
+        tus = sender
+        Harf = tus.Name
 
         Select Case Harf
             Case "B_Q"
@@ -392,8 +392,8 @@ Public Class Klavye
                     ' 1 and length 3, "a" + "ef" gives "aef" and the caret stays at 1.
                     ilk = Mid(TXBOX.Text, 1, sst)
                     syd = TXBOX.SelectedText
-                    ssss = Mid(TXBOX.Text, sst + lng + 1, Len(TXBOX.Text))
-                    TXBOX.Text = ilk & ssss
+                    son = Mid(TXBOX.Text, sst + lng + 1, Len(TXBOX.Text))
+                    TXBOX.Text = ilk & son
                     TXBOX.SelectionStart = sst
                 Else
                     ' No selection: delete the character before the caret. For "abcd" with the
@@ -402,8 +402,8 @@ Public Class Klavye
                     ' was.
                     ilk = Mid(TXBOX.Text, 1, sst - 1)
                     syd = TXBOX.SelectedText
-                    ssss = Mid(TXBOX.Text, sst + lng + 1, Len(TXBOX.Text))
-                    TXBOX.Text = ilk & ssss
+                    son = Mid(TXBOX.Text, sst + lng + 1, Len(TXBOX.Text))
+                    TXBOX.Text = ilk & son
                     TXBOX.SelectionStart = sst - 1
                 End If
             End If
@@ -448,9 +448,9 @@ Public Class Klavye
                 If lng > 0 And IL <> "" Then
                     ilk = Mid(TXBOX.Text, 1, sst)
                     syd = TXBOX.SelectedText
-                    ssss = Mid(TXBOX.Text, sst + lng + 1, Len(TXBOX.Text))
+                    son = Mid(TXBOX.Text, sst + lng + 1, Len(TXBOX.Text))
                     syd = IL
-                    TXBOX.Text = ilk & syd & ssss
+                    TXBOX.Text = ilk & syd & son
                     TXBOX.SelectionStart = sst + 1
                 Else
                     ' Insert at the caret. For "abcd" with the caret at 2 and key "X", "ab" + "X"
@@ -458,9 +458,9 @@ Public Class Klavye
                     ' leaves the caret where it was.
                     ilk = Mid(TXBOX.Text, 1, sst)
                     syd = TXBOX.SelectedText
-                    ssss = Mid(TXBOX.Text, sst + 1, Len(TXBOX.Text))
+                    son = Mid(TXBOX.Text, sst + 1, Len(TXBOX.Text))
                     syd = IL
-                    TXBOX.Text = ilk & syd & ssss
+                    TXBOX.Text = ilk & syd & son
                     TXBOX.SelectionStart = sst + Len(IL)
                 End If
             Catch ex As Exception
