@@ -32,12 +32,12 @@ Public Class Adisyonlar
         Me.Close() : Me.Dispose()
     End Sub
     Private Sub Btn_Sec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Sec.Click
-        Dim bark As Long = 0
-        bark = Me.DG0.CurrentCell.RowNumber
-        If NULN(DTD, bark, "a_id") <> 0 Then
-            Me.L1.Text = NULA(DTD, bark, "a_not")
-            Me.L1.Tag = NULD(DTD, bark, "a_id")
-            Me.L2.Text = NULA(DTD, bark, "a_kisi_sayisi")
+        Dim ROW As Long = 0
+        ROW = Me.DG0.CurrentCell.RowNumber
+        If NULN(DTD, ROW, "a_id") <> 0 Then
+            Me.L1.Text = NULA(DTD, ROW, "a_not")
+            Me.L1.Tag = NULD(DTD, ROW, "a_id")
+            Me.L2.Text = NULA(DTD, ROW, "a_kisi_sayisi")
         End If
         Me.Close() : Me.Dispose()
     End Sub
@@ -72,13 +72,13 @@ Public Class Adisyonlar
         End If
     End Sub
     Private Sub Btn_Duzelt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Duzelt.Click
-        Dim barx As Long = 0
-        barx = Me.DG0.CurrentCell.RowNumber
-        If NULN(DTD, barx, "a_id") <> 0 Then
-            Me.Txt_Notu.Text = NULA(DTD, barx, "a_not")
-            Me.Txt_FisNo.Text = NULA(DTD, barx, "a_fisno")
-            Me.Txt_KisiSay.Text = NULA(DTD, barx, "a_kisi_sayisi")
-            Me.L_KKON.Text = "ESKİ KAYIT" : Me.L_KKON.Tag = NULD(DTD, barx, "a_id")
+        Dim ROW As Long = 0
+        ROW = Me.DG0.CurrentCell.RowNumber
+        If NULN(DTD, ROW, "a_id") <> 0 Then
+            Me.Txt_Notu.Text = NULA(DTD, ROW, "a_not")
+            Me.Txt_FisNo.Text = NULA(DTD, ROW, "a_fisno")
+            Me.Txt_KisiSay.Text = NULA(DTD, ROW, "a_kisi_sayisi")
+            Me.L_KKON.Text = "ESKİ KAYIT" : Me.L_KKON.Tag = NULD(DTD, ROW, "a_id")
             Me.Panel2.Visible = False : Me.Panel1.Visible = True
             Me.Panel1.Size = New Size(237 * METRIK, 240 * METRIK)
             Me.Panel1.Location = New Point(0 * METRIK, 3 * METRIK)

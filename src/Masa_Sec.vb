@@ -35,12 +35,12 @@ Public Class Masa_Sec
     End Sub
 
     Private Sub Btn_Sec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Sec.Click
-        Dim bark As Long = 0
-        bark = Me.DG0.CurrentCell.RowNumber
+        Dim ROW As Long = 0
+        ROW = Me.DG0.CurrentCell.RowNumber
         ' A row without an id leaves the caller's label as it was.
-        If NULN(DTD, bark, "a_id") <> 0 Then
-            Me.L1.Text = NULA(DTD, bark, "a_adi")
-            Me.L1.Tag = NULN(DTD, bark, "a_id")
+        If NULN(DTD, ROW, "a_id") <> 0 Then
+            Me.L1.Text = NULA(DTD, ROW, "a_adi")
+            Me.L1.Tag = NULN(DTD, ROW, "a_id")
         End If
         Me.Close() : Me.Dispose()
     End Sub
