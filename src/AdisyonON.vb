@@ -440,22 +440,22 @@ Public Class AdisyonON
         ' Rows with no item id are skipped.
         If NULN(GTBL, ROW, "a_sid") = 0 Then Exit Sub
         Cursor.Current = Cursors.WaitCursor
-        Dim I As New Urun_sil
-        I.Label5.Text = NULA(GTBL, ROW, "a_adi")
-        I.Label5.Tag = NULN(GTBL, ROW, "a_sid")
-        I.Label6.Text = NULA(GTBL, ROW, "a_mik") & " / " & NULA(GTBL, ROW, "a_brf")
-        I.Label6.Tag = NULD(GTBL, ROW, "a_mik")
-        I.Label1.Tag = NULD(GTBL, ROW, "a_porsiyon")
-        I.Label7.Text = NULA(GTBL, ROW, "a_adi")
-        I.TextBox1.Text = NULD(GTBL, ROW, "a_mik")
+        Dim US As New Urun_sil
+        US.Label5.Text = NULA(GTBL, ROW, "a_adi")
+        US.Label5.Tag = NULN(GTBL, ROW, "a_sid")
+        US.Label6.Text = NULA(GTBL, ROW, "a_mik") & " / " & NULA(GTBL, ROW, "a_brf")
+        US.Label6.Tag = NULD(GTBL, ROW, "a_mik")
+        US.Label1.Tag = NULD(GTBL, ROW, "a_porsiyon")
+        US.Label7.Text = NULA(GTBL, ROW, "a_adi")
+        US.TextBox1.Text = NULD(GTBL, ROW, "a_mik")
 
-        I.Label10.Text = Label5.Tag
+        US.Label10.Text = Label5.Tag
 
-        I.Label11.Text = NULN(GTBL, ROW, "a_sira")
+        US.Label11.Text = NULN(GTBL, ROW, "a_sira")
 
-        I.L_AdsNo.Text = Val(L_AdsNo.Tag)
+        US.L_AdsNo.Text = Val(L_AdsNo.Tag)
         Cursor.Current = Cursors.Default
-        I.ShowDialog()
+        US.ShowDialog()
         ' Bills are reloaded before items, because the item query depends on the bill number.
         Adisyon_Bul(1)
         bul_adisyon()
